@@ -1,0 +1,52 @@
+Partial Class mdiForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ReportesMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalirToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AcercaDeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStripMain As System.Windows.Forms.StatusStrip
+    Friend WithEvents InusualesMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreocupantesMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CNFSMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametrosDeGrupoMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TipoCambioMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AsignacionDeGruposMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RazonesMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsuarioMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PerfilesMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuditoriaMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OficialesMenuI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConfiguracionMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InstitucionalesMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PersonaslMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClientesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PaisesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PersonasBoletinadasMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClientesBoletinadosMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GeneracionArchivosSITIToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActividadEconomicaMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InstitucionFinancieraMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TipoOperacionMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InstrumentoMonetarioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MonedaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MunicipioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PaisToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EstadoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrganismosInternacionalesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProductosMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubProductosMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AgentesMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TransaccionesMenuT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClientesSinKYCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlarmasKYCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents RelevantesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InusualesFraccionadasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

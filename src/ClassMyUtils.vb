@@ -64,16 +64,16 @@ Public Class ClassMyUtils
     Public Function ObtenFecha(ByVal FOriginal As Date, ByVal strFormato As String) As String
         Select Case UCase(strFormato)
             Case "DD/MM/YYYY"
-                ObtenFecha = Format(Day(FOriginal), "00") & "/" & _
+                ObtenFecha = Format(DateAndTime.Day(FOriginal), "00") & "/" & _
                 Format(Month(FOriginal), "00") & "/" & Year(FOriginal)
             Case "YYYY/MM/DD"
                 ObtenFecha = Year(FOriginal) & "/" & _
-                Format(Month(FOriginal), "00") & "/" & Format(Day(FOriginal), "00")
+                Format(Month(FOriginal), "00") & "/" & Format(DateAndTime.Day(FOriginal), "00")
             Case "MM/DD/YYYY"
                 ObtenFecha = Format(Month(FOriginal), "00") & "/" & _
-                Format(Day(FOriginal), "00") & "/" & Year(FOriginal)
+                Format(DateAndTime.Day(FOriginal), "00") & "/" & Year(FOriginal)
             Case "DDMMYYYY"
-                ObtenFecha = Format(Day(FOriginal), "00") & _
+                ObtenFecha = Format(DateAndTime.Day(FOriginal), "00") & _
                 Format(Month(FOriginal), "00") & Year(FOriginal)
         End Select
     End Function

@@ -150,7 +150,7 @@ Public Class ClassSITI
                     strCampoArchivo &= objDatos("idmoneda") & ";" '3
                     ' The operation date is built from its parts as yyyyMMdd, so it does not
                     ' depend on culture. Each part is zero-padded, so day 5 becomes "05".
-                    strCampoArchivo &= Format(Year(objDatos("fecha")), "0000") & Format(Month(objDatos("fecha")), "00") & Format(Day(objDatos("fecha")), "00") & ";" '8
+                    strCampoArchivo &= Format(Year(objDatos("fecha")), "0000") & Format(Month(objDatos("fecha")), "00") & Format(DateAndTime.Day(objDatos("fecha")), "00") & ";" '8
                     ' The detection date column is always empty in this file.
                     strCampoArchivo &= ";" ' Fecha Deteccion
 
@@ -372,8 +372,8 @@ Public Class ClassSITI
                                 .Append(rs24Datos("cuenta") & ";")
                                 .Append(Format(rs24Datos("monto"), "##############0.00") & ";")
                                 .Append(rs24Datos("idmoneda") & ";")
-                                .Append(Format(Year(rs24Datos("fecha")), "0000") & Format(Month(rs24Datos("fecha")), "00") & Format(Day(rs24Datos("fecha")), "00") & ";")
-                                .Append(Format(Year(rs24Datos("fecha")), "0000") & Format(Month(rs24Datos("fecha")), "00") & Format(Day(rs24Datos("fecha")), "00") & ";")
+                                .Append(Format(Year(rs24Datos("fecha")), "0000") & Format(Month(rs24Datos("fecha")), "00") & Format(DateAndTime.Day(rs24Datos("fecha")), "00") & ";")
+                                .Append(Format(Year(rs24Datos("fecha")), "0000") & Format(Month(rs24Datos("fecha")), "00") & Format(DateAndTime.Day(rs24Datos("fecha")), "00") & ";")
                                 .Append(rs24Datos("nacionalidad") & ";")
                                 .Append(rs24Datos("tipopersona") & ";")
                                 ' tipopersona 2 puts clientenom in the first name field, followed
@@ -469,7 +469,7 @@ Public Class ClassSITI
                 ' File name is "2", then the six-digit institution id with dashes removed, then
                 ' yyMMdd of fFinal, then ".002". Right(Year, 2) keeps the last two digits of the
                 ' year.
-                strNombreArchivo = "2" & Format(CType(rsParam("idinstitucionFinanciera").ToString.Replace("-", ""), Long), "000000") & Right(Year(fFinal), 2) & Format(Month(fFinal), "00") & Format(Day(fFinal), "00") & ".002"
+                strNombreArchivo = "2" & Format(CType(rsParam("idinstitucionFinanciera").ToString.Replace("-", ""), Long), "000000") & Right(Year(fFinal), 2) & Format(Month(fFinal), "00") & Format(DateAndTime.Day(fFinal), "00") & ".002"
                 strCampoTemp = objParam.ds.Tables(0).Rows(0).Item("rutainusuales") & "\" & strNombreArchivo
 
                 Try
@@ -549,7 +549,7 @@ Public Class ClassSITI
 
                             strCampoArchivo &= "2" & ";" '1
 
-                            strCampoArchivo &= Year(fFinal) & Format(Month(fFinal), "00") & Format(Day(fFinal), "00") & ";"
+                            strCampoArchivo &= Year(fFinal) & Format(Month(fFinal), "00") & Format(DateAndTime.Day(fFinal), "00") & ";"
 
                             strCampoArchivo &= Format(intID24, "000000") & ";" '6
 
@@ -593,11 +593,11 @@ Public Class ClassSITI
                                 End If
 
                                 strCampoArchivo &= objI24Data("idmoneda") & ";" '3
-                                strCampoArchivo &= Format(Year(objI24Data("fecha")), "0000") & Format(Month(objI24Data("fecha")), "00") & Format(Day(objI24Data("fecha")), "00") & ";" '8
+                                strCampoArchivo &= Format(Year(objI24Data("fecha")), "0000") & Format(Month(objI24Data("fecha")), "00") & Format(DateAndTime.Day(objI24Data("fecha")), "00") & ";" '8
                                 ' Here the detection date is always written, with no null check. A
                                 ' null fechadeteccion throws and ends the file, leaving earlier
                                 ' lines written and their rows marked.
-                                strCampoArchivo &= Format(Year(objI24Data("fechadeteccion")), "0000") & Format(Month(objI24Data("fechadeteccion")), "00") & Format(Day(objI24Data("fechadeteccion")), "00") & ";" '8
+                                strCampoArchivo &= Format(Year(objI24Data("fechadeteccion")), "0000") & Format(Month(objI24Data("fechadeteccion")), "00") & Format(DateAndTime.Day(objI24Data("fechadeteccion")), "00") & ";" '8
                                 strCampoArchivo &= objI24Data("nacionalidad") & ";" '3
 
                                 If objI24Data("tipopersona") <> 2 And objI24Data("tipopersona") <> 4 Then
@@ -769,7 +769,7 @@ Public Class ClassSITI
             objParam.fdtDataSet("SELECT * FROM ParamRep")
             If objParam.ds.Tables(0).Rows.Count <> 0 Then
                 rsParam = objParam.ds.Tables(0).Rows(0)
-                strNombreArchivo = "3" & Format(CType(rsParam("idinstitucionFinanciera").ToString.Replace("-", ""), Long), "000000") & Right(Year(Date.Now), 2) & Format(Month(fFinal), "00") & Format(Day(Date.Now), "00") & ".002"
+                strNombreArchivo = "3" & Format(CType(rsParam("idinstitucionFinanciera").ToString.Replace("-", ""), Long), "000000") & Right(Year(Date.Now), 2) & Format(Month(fFinal), "00") & Format(DateAndTime.Day(Date.Now), "00") & ".002"
                 strCampoTemp = objParam.ds.Tables(0).Rows(0).Item("rutapreocupantes") & "\" & strNombreArchivo
 
                 Try
@@ -829,7 +829,7 @@ Public Class ClassSITI
                             strCampoAlerta = ""
 
                             strCampoArchivo &= "3" & ";" '1
-                            strCampoArchivo &= Year(fFinal) & Format(Month(fFinal), "00") & Format(Day(fFinal), "00") & ";"
+                            strCampoArchivo &= Year(fFinal) & Format(Month(fFinal), "00") & Format(DateAndTime.Day(fFinal), "00") & ";"
                             strCampoArchivo &= Format(intID24, "000000") & ";" '6
                             strCampoArchivo &= Format(CType(rsParam.Item("idorganismointernacional").ToString.Replace("-", ""), Long), "000000") & ";" '8
                             strCampoArchivo &= Format(CType(rsParam.Item("idinstitucionfinanciera").ToString.Replace("-", ""), Long), "000000") & ";" '8
@@ -861,8 +861,8 @@ Public Class ClassSITI
                                 End If
 
                                 strCampoArchivo &= objI24Data("idmoneda") & ";" '3
-                                strCampoArchivo &= Format(Year(objI24Data("fecha")), "0000") & Format(Month(objI24Data("fecha")), "00") & Format(Day(objI24Data("fecha")), "00") & ";" '8
-                                strCampoArchivo &= Format(Year(objI24Data("fechadeteccion")), "0000") & Format(Month(objI24Data("fechadeteccion")), "00") & Format(Day(objI24Data("fechadeteccion")), "00") & ";" '8
+                                strCampoArchivo &= Format(Year(objI24Data("fecha")), "0000") & Format(Month(objI24Data("fecha")), "00") & Format(DateAndTime.Day(objI24Data("fecha")), "00") & ";" '8
+                                strCampoArchivo &= Format(Year(objI24Data("fechadeteccion")), "0000") & Format(Month(objI24Data("fechadeteccion")), "00") & Format(DateAndTime.Day(objI24Data("fechadeteccion")), "00") & ";" '8
                                 strCampoArchivo &= objI24Data("nacionalidad") & ";" '3
 
                                 If objI24Data("tipopersona") <> 2 And objI24Data("tipopersona") <> 4 Then
@@ -1154,12 +1154,12 @@ Public Class ClassSITI
                             strCampoArchivo &= Format(objDatos("monto"), "##############0.00") & ";" '17 
                         End If
                         strCampoArchivo &= objDatos("clave") & ";" '3
-                        strCampoArchivo &= Format(Year(objDatos("fecha")), "0000") & Format(Month(objDatos("fecha")), "00") & Format(Day(objDatos("fecha")), "00") & ";" '8
+                        strCampoArchivo &= Format(Year(objDatos("fecha")), "0000") & Format(Month(objDatos("fecha")), "00") & Format(DateAndTime.Day(objDatos("fecha")), "00") & ";" '8
                         ' Only idalarma 2 gets a detection date, and only when one is present.
                         ' Every other row leaves this field empty.
                         If objDatos.Item("idalarma") = 2 Then
                             If Not IsDBNull(objDatos("fechadeteccion")) Then
-                                strCampoArchivo &= Format(Year(objDatos("fechadeteccion")), "0000") & Format(Month(objDatos("fechadeteccion")), "00") & Format(Day(objDatos("fechadeteccion")), "00") & ";" '8
+                                strCampoArchivo &= Format(Year(objDatos("fechadeteccion")), "0000") & Format(Month(objDatos("fechadeteccion")), "00") & Format(DateAndTime.Day(objDatos("fechadeteccion")), "00") & ";" '8
                             Else
                                 strCampoArchivo &= ";"
                             End If
@@ -1348,8 +1348,8 @@ Public Class ClassSITI
                                     .Append(rs24Datos("cuenta") & ";")
                                     .Append(Format(rs24Datos("monto"), "##############0.00") & ";")
                                     .Append(rs24Datos("idmoneda") & ";")
-                                    .Append(Format(Year(rs24Datos("fecha")), "0000") & Format(Month(rs24Datos("fecha")), "00") & Format(Day(rs24Datos("fecha")), "00") & ";")
-                                    .Append(Format(Year(rs24Datos("fecha")), "0000") & Format(Month(rs24Datos("fecha")), "00") & Format(Day(rs24Datos("fecha")), "00") & ";")
+                                    .Append(Format(Year(rs24Datos("fecha")), "0000") & Format(Month(rs24Datos("fecha")), "00") & Format(DateAndTime.Day(rs24Datos("fecha")), "00") & ";")
+                                    .Append(Format(Year(rs24Datos("fecha")), "0000") & Format(Month(rs24Datos("fecha")), "00") & Format(DateAndTime.Day(rs24Datos("fecha")), "00") & ";")
                                     .Append(rs24Datos("nacionalidad") & ";")
                                     .Append(rs24Datos("tipopersona") & ";")
                                     If rs24Datos("tipopersona") = 2 Then ' 1 Moral
@@ -1436,7 +1436,7 @@ Public Class ClassSITI
                 ' File name is "2", then the institution id converted with CLng and padded to six
                 ' digits, then the two-digit year, month and day of fFinal, then ".002".
                 ' Substring(2, 2) assumes a four-digit year.
-                strNombreArchivo = "2" & Format(CLng(rsParam("idinstitucionFinanciera")), "000000") & Year(fFinal).ToString.Substring(2, 2) & Format(Month(fFinal), "00") & Format(Day(fFinal), "00") & ".002"
+                strNombreArchivo = "2" & Format(CLng(rsParam("idinstitucionFinanciera")), "000000") & Year(fFinal).ToString.Substring(2, 2) & Format(Month(fFinal), "00") & Format(DateAndTime.Day(fFinal), "00") & ".002"
                 strCopiarEn = objParam.ds.Tables(0).Rows(0).Item("rutainusuales") & "\Reportes\" & strNombreArchivo
                 If Not System.IO.Directory.Exists(objParam.ds.Tables(0).Rows(0).Item("rutainusuales")) Then
                     System.IO.Directory.CreateDirectory(objParam.ds.Tables(0).Rows(0).Item("rutainusuales"))
@@ -1473,7 +1473,7 @@ Public Class ClassSITI
 
                             strCampoArchivo &= "2" & ";" '1
 
-                            strCampoArchivo &= Year(fFinal) & Format(Month(fFinal), "00") & Format(Day(fFinal), "00") & ";"
+                            strCampoArchivo &= Year(fFinal) & Format(Month(fFinal), "00") & Format(DateAndTime.Day(fFinal), "00") & ";"
 
                             strCampoArchivo &= Format(intID24, "000000") & ";" '6
 
@@ -1503,11 +1503,11 @@ Public Class ClassSITI
 
 
                             strCampoArchivo &= objI24Data("clave") & ";" '3
-                            strCampoArchivo &= Format(Year(objI24Data("fecha")), "0000") & Format(Month(objI24Data("fecha")), "00") & Format(Day(objI24Data("fecha")), "00") & ";" '8
+                            strCampoArchivo &= Format(Year(objI24Data("fecha")), "0000") & Format(Month(objI24Data("fecha")), "00") & Format(DateAndTime.Day(objI24Data("fecha")), "00") & ";" '8
                             ' For idalarma 2, a null detection date leaves the field empty.
                             If objI24Data.Item("idalarma") = 2 Then
                                 If Not IsDBNull(objI24Data("fechadeteccion")) Then
-                                    strCampoArchivo &= Format(Year(objI24Data("fechadeteccion")), "0000") & Format(Month(objI24Data("fechadeteccion")), "00") & Format(Day(objI24Data("fechadeteccion")), "00") & ";" '8
+                                    strCampoArchivo &= Format(Year(objI24Data("fechadeteccion")), "0000") & Format(Month(objI24Data("fechadeteccion")), "00") & Format(DateAndTime.Day(objI24Data("fechadeteccion")), "00") & ";" '8
                                 Else
                                     strCampoArchivo &= ";"
                                 End If
@@ -1518,7 +1518,7 @@ Public Class ClassSITI
                                 ' whole file.
                                 Dim fechaArchivoDos As String
                                 fechaArchivoDos = CStr(objI24Data("fechadeteccion"))
-                                strCampoArchivo &= Format(Year(fechaArchivoDos), "0000") & Format(Month(fechaArchivoDos), "00") & Format(Day(fechaArchivoDos), "00") & ";"
+                                strCampoArchivo &= Format(Year(fechaArchivoDos), "0000") & Format(Month(fechaArchivoDos), "00") & Format(DateAndTime.Day(fechaArchivoDos), "00") & ";"
                             End If
 
                             strCampoArchivo &= objI24Data("nacionalidad") & ";" '3
@@ -1657,7 +1657,7 @@ Public Class ClassSITI
                 rsParam = objParam.ds.Tables(0).Rows(0)
                 ' This name uses the four-digit year: "3", then the six-digit id, then yyyyMMdd of
                 ' fFinal, then ".002".
-                strNombreArchivo = "3" & Format(CLng(rsParam("idinstitucionFinanciera")), "000000") & Year(fFinal) & Format(Month(fFinal), "00") & Format(Day(fFinal), "00") & ".002"
+                strNombreArchivo = "3" & Format(CLng(rsParam("idinstitucionFinanciera")), "000000") & Year(fFinal) & Format(Month(fFinal), "00") & Format(DateAndTime.Day(fFinal), "00") & ".002"
                 strCopiarEn = objParam.ds.Tables(0).Rows(0).Item("rutainusuales") & "\Reportes\" & strNombreArchivo
                 If Not System.IO.Directory.Exists(objParam.ds.Tables(0).Rows(0).Item("rutainusuales")) Then
                     System.IO.Directory.CreateDirectory(objParam.ds.Tables(0).Rows(0).Item("rutainusuales"))
@@ -1712,7 +1712,7 @@ Public Class ClassSITI
                                 strCampoArchivo = ""
                                 strCampoAlerta = ""
                                 strCampoArchivo &= "3" & ";" '1
-                                strCampoArchivo &= Year(fFinal) & Format(Month(fFinal), "00") & Format(Day(fFinal), "00") & ";"
+                                strCampoArchivo &= Year(fFinal) & Format(Month(fFinal), "00") & Format(DateAndTime.Day(fFinal), "00") & ";"
                                 strCampoArchivo &= Format(intID24, "000000") & ";" '6
                                 strCampoArchivo &= Format(CType(rsParam.Item("idorganismointernacional").ToString.Replace("-", ""), Long), "000000") & ";" '8
                                 strCampoArchivo &= Format(CType(rsParam.Item("idinstitucionfinanciera").ToString.Replace("-", ""), Long), "000000") & ";" '8
@@ -1745,8 +1745,8 @@ Public Class ClassSITI
                                     End If
 
                                     strCampoArchivo &= objI24Data("idmoneda") & ";" '3
-                                    strCampoArchivo &= Format(Year(objI24Data("fecha")), "0000") & Format(Month(objI24Data("fecha")), "00") & Format(Day(objI24Data("fecha")), "00") & ";" '8
-                                    strCampoArchivo &= Format(Year(objI24Data("fechadeteccion")), "0000") & Format(Month(objI24Data("fechadeteccion")), "00") & Format(Day(objI24Data("fechadeteccion")), "00") & ";" '8
+                                    strCampoArchivo &= Format(Year(objI24Data("fecha")), "0000") & Format(Month(objI24Data("fecha")), "00") & Format(DateAndTime.Day(objI24Data("fecha")), "00") & ";" '8
+                                    strCampoArchivo &= Format(Year(objI24Data("fechadeteccion")), "0000") & Format(Month(objI24Data("fechadeteccion")), "00") & Format(DateAndTime.Day(objI24Data("fechadeteccion")), "00") & ";" '8
                                     strCampoArchivo &= objI24Data("nacionalidad") & ";" '3
 
 
@@ -1911,7 +1911,7 @@ Public Class ClassSITI
                 rsParam = objParam.ds.Tables(0).Rows(0)
 
                 ' Same name pattern and folder as ArchivoInusuales.
-                strNombreArchivo = "2" & Format(CLng(rsParam("idinstitucionFinanciera")), "000000") & Year(fFinal).ToString.Substring(2, 2) & Format(Month(fFinal), "00") & Format(Day(fFinal), "00") & ".002"
+                strNombreArchivo = "2" & Format(CLng(rsParam("idinstitucionFinanciera")), "000000") & Year(fFinal).ToString.Substring(2, 2) & Format(Month(fFinal), "00") & Format(DateAndTime.Day(fFinal), "00") & ".002"
 
                 strCampoTemp = objParam.ds.Tables(0).Rows(0).Item("rutainusuales") & "\Reportes\" & strNombreArchivo
                 If Not System.IO.Directory.Exists(objParam.ds.Tables(0).Rows(0).Item("rutainusuales")) Then
@@ -1953,7 +1953,7 @@ Public Class ClassSITI
 
                             strCampoArchivo &= "2" & ";" '1
 
-                            strCampoArchivo &= Year(fFinal) & Format(Month(fFinal), "00") & Format(Day(fFinal), "00") & ";"
+                            strCampoArchivo &= Year(fFinal) & Format(Month(fFinal), "00") & Format(DateAndTime.Day(fFinal), "00") & ";"
                             strCampoArchivo &= Format(intID24, "000000") & ";" '6
 
                             strCampoArchivo &= "00" & rsParam.Item("idorganismointernacional") & ";" '8
@@ -1978,10 +1978,10 @@ Public Class ClassSITI
 
 
                             strCampoArchivo &= objI24Data("clave") & ";" '3
-                            strCampoArchivo &= Format(Year(objI24Data("fecha")), "0000") & Format(Month(objI24Data("fecha")), "00") & Format(Day(objI24Data("fecha")), "00") & ";" '8
+                            strCampoArchivo &= Format(Year(objI24Data("fecha")), "0000") & Format(Month(objI24Data("fecha")), "00") & Format(DateAndTime.Day(objI24Data("fecha")), "00") & ";" '8
                             If objI24Data.Item("idalarma") = 2 Then
                                 If Not IsDBNull(objI24Data("fechadeteccion")) Then
-                                    strCampoArchivo &= Format(Year(objI24Data("fechadeteccion")), "0000") & Format(Month(objI24Data("fechadeteccion")), "00") & Format(Day(objI24Data("fechadeteccion")), "00") & ";" '8
+                                    strCampoArchivo &= Format(Year(objI24Data("fechadeteccion")), "0000") & Format(Month(objI24Data("fechadeteccion")), "00") & Format(DateAndTime.Day(objI24Data("fechadeteccion")), "00") & ";" '8
                                 Else
                                     strCampoArchivo &= ";"
                                 End If
@@ -1990,7 +1990,7 @@ Public Class ClassSITI
                                 ' under the current culture, and a null value throws.
                                 Dim fechaArchivoDos As String
                                 fechaArchivoDos = CStr(objI24Data("fechadeteccion"))
-                                strCampoArchivo &= Format(Year(fechaArchivoDos), "0000") & Format(Month(fechaArchivoDos), "00") & Format(Day(fechaArchivoDos), "00") & ";"
+                                strCampoArchivo &= Format(Year(fechaArchivoDos), "0000") & Format(Month(fechaArchivoDos), "00") & Format(DateAndTime.Day(fechaArchivoDos), "00") & ";"
                             End If
 
                             strCampoArchivo &= objI24Data("nacionalidad") & ";" '3

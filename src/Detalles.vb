@@ -6,7 +6,7 @@ Imports CLIENTE.SenteciasSQL
 ''' </summary>
 Public Class Detalles
     Inherits System.Windows.Forms.Form
-    Dim frmReporteDivisas As New InusualesDivisas
+    Dim frmReporteDivisas As New RepOpInusuales
     Dim clCmp As New clsComplejo
     Dim clCmp1 As New clsComplejo
     Dim clCmpCombo As New clsComplejo

@@ -90,6 +90,7 @@ Partial Public Class mdiForm
         Dim strSql As String
         Dim cmiConn As SqlCommand
         Dim cnConexion As SqlConnection
+        Dim Conexion As SqlConnection
         Dim da As New SqlDataAdapter
         Dim ds As DataSet
         Dim intId As Integer

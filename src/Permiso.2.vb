@@ -33,7 +33,6 @@ Partial Public Class Permiso
     ''' Declared without As, so this field is Object holding a boxed 0, because local type inference
     ''' never applies to fields. Any arithmetic or comparison on it is late-bound at run time.
     ''' </summary>
-    Dim liperfil = 0
     ''' <summary>
     ''' One adapter instance serves the whole form for as long as it is open.
     ''' </summary>

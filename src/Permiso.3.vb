@@ -5,9 +5,7 @@ Partial Public Class Permiso
     ''' <summary>
     ''' Nothing for an Integer is 0, which Load treats as a new profile.
     ''' </summary>
-    Private liperfil As Integer = Nothing
 
-    Dim dap As SqlDataAdapter = New SqlDataAdapter
 
     Public Sub New(ByVal perfil As Integer, ByVal nombre As String)
         ' Llamada necesaria para el diseñador.
@@ -58,8 +56,6 @@ Partial Public Class Permiso
         Me.TabControl3.TabPages.Remove(Me.SIARA)
 
     End Sub
-    Dim dicDesde As Dictionary(Of String, Integer) = New Dictionary(Of String, Integer)
-    Dim dicHacia As Dictionary(Of String, Integer) = New Dictionary(Of String, Integer)
 
     Private Sub Enlazar()
 

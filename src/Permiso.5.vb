@@ -5,7 +5,6 @@ Partial Public Class Permiso
     ''' Profile number passed to every stored procedure on this form. Being an Integer, it is always
     ''' appended as plain digits, e.g. "spS_PerfilPermisos 7".
     ''' </summary>
-    Dim liperfil As Integer
 
     ''' <summary>
     ''' Dependency rule: ticking this option also ticks the options it needs. Unticking never clears

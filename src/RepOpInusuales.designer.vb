@@ -981,4 +981,31 @@ Partial Class RepOpInusuales
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents BtnConsul As System.Windows.Forms.Button
+    Friend WithEvents BtnExpor As System.Windows.Forms.Button
+    Friend WithEvents BtnRefres As System.Windows.Forms.Button
+    Friend WithEvents BtnSal As System.Windows.Forms.Button
+    Friend WithEvents btnAgrupar As System.Windows.Forms.Button
+    Friend WithEvents dtpFechaInicio As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpFechaFin As System.Windows.Forms.DateTimePicker
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents Img_logoCabecera As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents lblAreaUsuario As System.Windows.Forms.Label
+    Friend WithEvents lblFin As System.Windows.Forms.Label
+    Friend WithEvents lblFooter As System.Windows.Forms.Label
+    Friend WithEvents lblInicio As System.Windows.Forms.Label
+    Friend WithEvents lblMontKYC As System.Windows.Forms.Label
+    Friend WithEvents lblNumReg As System.Windows.Forms.Label
+    Friend WithEvents lblSPIDRecepcion As System.Windows.Forms.Label
+    Friend WithEvents panel2 As System.Windows.Forms.Panel
+    Friend WithEvents panel3 As System.Windows.Forms.Panel
+    Friend WithEvents txtCuenta As System.Windows.Forms.TextBox
 End Class

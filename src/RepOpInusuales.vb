@@ -7,7 +7,7 @@ Partial Public Class RepOpInusuales
     ''' <summary>
     ''' Each of these fills one filter combo on load.
     ''' </summary>
-    Dim Patron, Cliente, Estatus, Producto As clsComplejo
+    Dim Patron As New clsComplejo, Cliente As New clsComplejo, Estatus As New clsComplejo, Producto As New clsComplejo
     Dim BanCliente, BanCuenta, BanPatron, BanStatus As Boolean
 
     Friend WithEvents C1TrueDBGrid1 As C1.Win.C1TrueDBGrid.C1TrueDBGrid
@@ -48,7 +48,11 @@ Partial Public Class RepOpInusuales
     Friend WithEvents DesHeader As System.Windows.Forms.Label
     Friend WithEvents cmbProducto As System.Windows.Forms.ComboBox
 
-    Private Sub InusualesDivisas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub InusualesDivisas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' TipoReporte is set through the type name, so it is shared. It applies to every user of
         ' clsComplejo, not just this form, and stays in effect after the form closes.
         clsComplejo.TipoReporte = 5

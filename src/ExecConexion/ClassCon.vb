@@ -1,11 +1,11 @@
 Namespace ExecConexion
-Public Class ClassCon
+Partial Public Class clsComplejo
     Public Indice As Integer
     Public cnString As String
     Public lsSQL As String
     Public cn As New SqlClient.SqlConnection
 
-    Public Sub ConectaBD(ByVal sAmbienteConexion As String)
+    Public Sub ConectaBD(Optional ByVal sAmbienteConexion As String = "")
         Try
             If cn.State = ConnectionState.Closed Then
                 Dim oRegistray As New LeeEditorRegistro

@@ -142,7 +142,6 @@ Namespace C1.Win.C1TrueDBGrid
         Friend ReadOnly Name As String
         Friend ReadOnly GridColumn As DataGridViewColumn
         Friend CheckBox As Boolean
-        Private _format As String
         Public ReadOnly Property ValueItems As ValueItems
         Public ReadOnly Property GroupInfo As GroupInfo
 
@@ -154,15 +153,8 @@ Namespace C1.Win.C1TrueDBGrid
             GroupInfo = New GroupInfo(Me)
         End Sub
 
+        ' "Currency" shows the column's numbers as money.
         Public Property NumberFormat As String
-            Get
-                Return _format
-            End Get
-            Set(value As String)
-                _format = value
-                If value = "Currency" Then GridColumn.DefaultCellStyle.Format = "C"
-            End Set
-        End Property
 
         ' Value and Text of the current row (Grid.Row).
         Public ReadOnly Property Value As Object
@@ -186,10 +178,9 @@ Namespace C1.Win.C1TrueDBGrid
         Public Function CellText(row As Integer) As String
             Dim v = ValueItems.Display(CellValue(row))
             If v Is Nothing OrElse IsDBNull(v) Then Return ""
-            If _format = "Currency" AndAlso IsNumeric(v) Then Return String.Format("{0:C}", v)
+            If NumberFormat = "Currency" AndAlso IsNumeric(v) Then Return String.Format("{0:C}", v)
             Return v.ToString()
         End Function
-
     End Class
 
     Public Class C1DataColumnCollection
@@ -330,6 +321,7 @@ Namespace C1.Win.C1TrueDBGrid
         ' A DataSet (with the member naming its table), a DataTable or a DataView; Nothing unbinds.
         Public Sub SetDataBinding(dataSource As Object, dataMember As String)
             _source = dataSource
+            Inner.DataSource = Nothing
             Columns.Clear()
             GroupColumn = Nothing
             _row = 0
@@ -496,8 +488,10 @@ Namespace C1.Win.C1TrueDBGrid
                 a.CellStyle.ApplyTo(e.CellStyle)
             End If
             Dim col = Columns(e.ColumnIndex)
+            e.Value = col.CellText(e.RowIndex)
+            e.FormattingApplied = True
             For Each rs In Split.DisplayColumns(e.ColumnIndex).RegexStyles
-                If rs.Key.IsMatch(col.CellText(e.RowIndex)) Then rs.Value.ApplyTo(e.CellStyle)
+                If rs.Key.IsMatch(e.Value) Then rs.Value.ApplyTo(e.CellStyle)
             Next
         End Sub
 

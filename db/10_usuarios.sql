@@ -32,8 +32,10 @@ FROM Usuario u JOIN Perfil p ON p.IdPerfil = u.IdPerfil;
 -- grants (Etiqueta = the item's Name); otherwise Etiqueta is the check box caption. Control is
 -- the check box Name (for module 5 the button of the official-letters module). Modules: 1 client,
 -- 2 server, 3 KYC, 4 KYE, 5 official letters. Seccion is the tab of Permiso.
--- Group items (ToolStripMenuItem1..6) are enabled by each group permission (22, 29, 33, 55);
--- menu items without a check box of their own go with their group's permission.
+-- Group items and items without a check box of their own go with their group's permission:
+-- ToolStripMenuItem1 Seguridad 29, 2 Actualizadores 22 (and RazonesMenu), 3 Catálogos 33,
+-- 4 Listas Negras 55 (and PaisesToolStripMenuItem), 5 KYC with its two items 71, 6 Otros 75
+-- (with UmbralesToolStripMenuItem, Rep6ToolStripMenuItem), GeneracionArchivosSITI 9, ACMensual 121.
 CREATE TABLE Controles (
   IdModulo INT NOT NULL,
   IdControl INT NOT NULL,
@@ -136,7 +138,8 @@ BEGIN
     WHEN 4 THEN
       SELECT c.Control AS control, pp.Activo AS activo, c.Etiqueta AS ETIQUETA
       FROM PerfilPermiso pp JOIN Controles c ON c.IdModulo = pp.IdModulo AND c.IdControl = pp.IdControl
-      WHERE pp.IdPerfil = p_IdPerfil AND pp.IdModulo = 1 AND pp.Activo = 1;
+      WHERE pp.IdPerfil = p_IdPerfil AND pp.IdModulo = 1 AND pp.Activo = 1
+      ORDER BY pp.IdControl; -- the "Inusuales" row (1) before its sub-options, which Permiso clears on it
     WHEN 6 THEN
       IF p_IdPerfil = 0 THEN
         INSERT INTO Perfil (Perfil) VALUES (TRIM(p_Nombre));
@@ -202,30 +205,15 @@ INSERT INTO Controles (IdModulo, IdControl, Control, Etiqueta, Descripcion, Secc
 (1,9,'chkFormatoCNBV','CNFSMenu','CNBV','Reportes'),
 (1,9,'chkFormatoCNBV','GeneracionArchivosSITIToolStripMenuItem','CNBV','Reportes'),
 (1,22,'chkActual','RazonesMenu','Actualizadores','Actualizadores'),
-(1,22,'chkActual','ToolStripMenuItem1','Actualizadores','Actualizadores'),
 (1,22,'chkActual','ToolStripMenuItem2','Actualizadores','Actualizadores'),
-(1,22,'chkActual','ToolStripMenuItem3','Actualizadores','Actualizadores'),
-(1,22,'chkActual','ToolStripMenuItem4','Actualizadores','Actualizadores'),
-(1,22,'chkActual','ToolStripMenuItem5','Actualizadores','Actualizadores'),
-(1,22,'chkActual','ToolStripMenuItem6','Actualizadores','Actualizadores'),
 (1,23,'ParametrosDeGrupoMenu','ParametrosDeGrupoMenu','Parámetros de Grupo','Actualizadores'),
 (1,25,'chkTipoCambio','TipoCambioMenu','Tipo de Cambio','Actualizadores'),
 (1,27,'chkAsigGrpo','AsignacionDeGruposMenu','Asignación de Grupos','Actualizadores'),
 (1,29,'chkSeguridad','ToolStripMenuItem1','Seguridad','Seguridad'),
-(1,29,'chkSeguridad','ToolStripMenuItem2','Seguridad','Seguridad'),
-(1,29,'chkSeguridad','ToolStripMenuItem3','Seguridad','Seguridad'),
-(1,29,'chkSeguridad','ToolStripMenuItem4','Seguridad','Seguridad'),
-(1,29,'chkSeguridad','ToolStripMenuItem5','Seguridad','Seguridad'),
-(1,29,'chkSeguridad','ToolStripMenuItem6','Seguridad','Seguridad'),
 (1,30,'chkUsuario','UsuarioMenu','Usuarios','Seguridad'),
 (1,31,'chkPerfil','PerfilesMenu','Perfiles','Seguridad'),
 (1,32,'chkAuditoria','AuditoriaMenu','Auditoría','Seguridad'),
-(1,33,'chkCatalogos','ToolStripMenuItem1','Catalogos','Catálogos'),
-(1,33,'chkCatalogos','ToolStripMenuItem2','Catalogos','Catálogos'),
 (1,33,'chkCatalogos','ToolStripMenuItem3','Catalogos','Catálogos'),
-(1,33,'chkCatalogos','ToolStripMenuItem4','Catalogos','Catálogos'),
-(1,33,'chkCatalogos','ToolStripMenuItem5','Catalogos','Catálogos'),
-(1,33,'chkCatalogos','ToolStripMenuItem6','Catalogos','Catálogos'),
 (1,34,'chkOficiales','OficialesMenuI','Oficiales','Catálogos'),
 (1,35,'chkPais','PaisToolStripMenuItem','País','Catálogos'),
 (1,36,'chkTipOp','TipoOperacionMenu','Tipo Operación','Catálogos'),
@@ -240,12 +228,7 @@ INSERT INTO Controles (IdModulo, IdControl, Control, Etiqueta, Descripcion, Secc
 (1,47,'chkMoneda','MonedaToolStripMenuItem','Moneda','Catálogos'),
 (1,48,'chkIntitucional','InstitucionalesMenu','Institucionales','Catálogos'),
 (1,55,'chkListasrest','PaisesToolStripMenuItem','Listas Negras','Listas Negras'),
-(1,55,'chkListasrest','ToolStripMenuItem1','Listas Negras','Listas Negras'),
-(1,55,'chkListasrest','ToolStripMenuItem2','Listas Negras','Listas Negras'),
-(1,55,'chkListasrest','ToolStripMenuItem3','Listas Negras','Listas Negras'),
 (1,55,'chkListasrest','ToolStripMenuItem4','Listas Negras','Listas Negras'),
-(1,55,'chkListasrest','ToolStripMenuItem5','Listas Negras','Listas Negras'),
-(1,55,'chkListasrest','ToolStripMenuItem6','Listas Negras','Listas Negras'),
 (1,56,'ChkPersonas','PersonasBoletinadasMenu','Búsqueda','Listas Negras'),
 (1,56,'ChkPersonas','PersonaslMenu','Búsqueda','Listas Negras'),
 (1,57,'chkClientes','ClientesBoletinadosMenu','Coincidencias Detectadas','Listas Negras'),
@@ -259,10 +242,12 @@ INSERT INTO Controles (IdModulo, IdControl, Control, Etiqueta, Descripcion, Secc
 (1,71,'chkPerfTran','AlarmasKYCToolStripMenuItem','Alarmas Perfil Transaccional','Reportes'),
 (1,71,'chkPerfTran','ClientesSinKYCToolStripMenuItem','Alarmas Perfil Transaccional','Reportes'),
 (1,71,'chkPerfTran','PerfilTransaccionalToolStripMenuItem','Alarmas Perfil Transaccional','Reportes'),
+(1,71,'chkPerfTran','ToolStripMenuItem5','Alarmas Perfil Transaccional','Reportes'),
 (1,73,'chkConfigClaves','ConfiguracionClavesToolStripMenuItem','Configuración Claves','Seguridad'),
 (1,74,'ChkModuloClientes','Módulo Clientes','Módulo Clientes','Módulos'),
 (1,75,'chkReportes','Rep6ToolStripMenuItem','Reportes','Reportes'),
 (1,75,'chkReportes','ReportesMenu','Reportes','Reportes'),
+(1,75,'chkReportes','ToolStripMenuItem6','Reportes','Reportes'),
 (1,75,'chkReportes','UmbralesToolStripMenuItem','Reportes','Reportes'),
 (1,80,'ChkMant','MantenimientoToolStripMenuItem','Mantenimiento','Catálogos'),
 (1,81,'chkIngrDep','IngresosDepositosToolStripMenuItem','Ingresos/Depósitos','Reportes'),

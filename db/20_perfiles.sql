@@ -37,7 +37,7 @@ CREATE TABLE CAT_MUNICIPIO (
   IDESTADO INT NULL
 );
 
-CREATE TABLE FUNCIONARIOS (
+CREATE TABLE FUNCIONARIO (
   IdFuncionario INT AUTO_INCREMENT PRIMARY KEY,
   Nombre1 VARCHAR(100) NOT NULL DEFAULT '',
   ApellidoPaterno VARCHAR(100) NOT NULL DEFAULT '',
@@ -156,7 +156,7 @@ BEGIN
          IDESTADONACIMIENTO, IDPAISNACIMIENTO, NUMEROINT, NUMEROEXT, IDPAIS, Area, RFC, CURP, Calle, Colonia,
          CP, Telefono, Puesto, Departamento, IdSucursal, IdEstado, IdNacionalidad, IdPlaza, IDMUNICIPIO,
          EMAIL, ESTATUS
-  FROM FUNCIONARIOS WHERE p_IdFuncionario = 0 OR IdFuncionario = p_IdFuncionario
+  FROM FUNCIONARIO WHERE p_IdFuncionario = 0 OR IdFuncionario = p_IdFuncionario
   ORDER BY IdFuncionario;
 END$$
 
@@ -171,7 +171,7 @@ CREATE PROCEDURE sp_CargarFuncionario(p_IdFuncionario INT, p_IdPaisNacimiento IN
   p_Departamento VARCHAR(100), p_Puesto VARCHAR(100), p_Fecha DATETIME, p_FechaBaja DATETIME, p_Estatus BOOLEAN)
 BEGIN
   IF p_IdFuncionario IS NULL THEN
-    INSERT INTO FUNCIONARIOS (Nombre1, ApellidoPaterno, ApellidoMaterno, NoEmpleado, FECHANACIMIENTO, IDSEXO,
+    INSERT INTO FUNCIONARIO (Nombre1, ApellidoPaterno, ApellidoMaterno, NoEmpleado, FECHANACIMIENTO, IDSEXO,
       IDESTADONACIMIENTO, IDPAISNACIMIENTO, NUMEROINT, NUMEROEXT, IDPAIS, Area, RFC, CURP, Calle, Colonia, CP,
       Telefono, Puesto, Departamento, IdSucursal, IdEstado, IdNacionalidad, IdPlaza, IDMUNICIPIO, EMAIL, ESTATUS,
       FechaAlta, FechaBaja)
@@ -182,7 +182,7 @@ BEGIN
       p_IdSucursal, p_IdEstado, p_IdNacionalidad, p_IdPlaza, p_IdMunicipio, IFNULL(p_Email, ''), IFNULL(p_Estatus, 1),
       IFNULL(p_Fecha, NOW()), p_FechaBaja);
   ELSE
-    UPDATE FUNCIONARIOS SET Nombre1 = IFNULL(p_Nombre, ''), ApellidoPaterno = IFNULL(p_ApellidoPaterno, ''),
+    UPDATE FUNCIONARIO SET Nombre1 = IFNULL(p_Nombre, ''), ApellidoPaterno = IFNULL(p_ApellidoPaterno, ''),
       ApellidoMaterno = IFNULL(p_ApellidoMaterno, ''), NoEmpleado = IFNULL(p_NoEmpleado, ''),
       FECHANACIMIENTO = p_FechaNacimiento, IDSEXO = p_IdSexo, IDESTADONACIMIENTO = p_IdEstadoNacimiento,
       IDPAISNACIMIENTO = p_IdPaisNacimiento, NUMEROINT = IFNULL(p_NumeroInt, ''), NUMEROEXT = IFNULL(p_NumeroExt, ''),
@@ -212,7 +212,7 @@ BEGIN
          e.Estado AS `Estado`, pa.PAIS AS `País`, n.DESCRIPCION AS `Nacionalidad`, f.Telefono AS `Teléfono`,
          f.EMAIL AS `Email`, f.Area AS `Área`, f.Departamento, f.Puesto, s.NOMBRESUCURSAL AS `Sucursal`,
          pl.PLAZA AS `Plaza`, CASE WHEN f.ESTATUS = 1 THEN 'ACTIVO' ELSE 'INACTIVO' END AS `Estatus`
-  FROM FUNCIONARIOS f
+  FROM FUNCIONARIO f
   LEFT JOIN CAT_GENERO g ON g.IDSEXO = f.IDSEXO
   LEFT JOIN Cat_Estado en ON en.IdEstado = f.IDESTADONACIMIENTO
   LEFT JOIN Cat_Estado e ON e.IdEstado = f.IdEstado

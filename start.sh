@@ -44,7 +44,7 @@ if [ "$recreate" = 1 ]; then mariadb -e 'DROP DATABASE IF EXISTS MINDS'; fi
 if [ -z "$(mariadb -N -e "SHOW DATABASES LIKE 'minds'")" ]; then
   mariadb -e 'CREATE DATABASE MINDS CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci'
   for f in $(LC_ALL=C ls db/*.sql 2>/dev/null); do
-    mariadb MINDS < "$f" || { echo "loading $f failed" >&2; mariadb -e 'DROP DATABASE MINDS'; exit 1; }
+    mariadb --default-character-set=utf8mb4 MINDS < "$f" || { echo "loading $f failed" >&2; mariadb -e 'DROP DATABASE MINDS'; exit 1; }
   done
 fi
 mariadb -e "CREATE USER IF NOT EXISTS 'minds'@'localhost' IDENTIFIED BY 'minds';

@@ -318,7 +318,7 @@ Public Class ClassSITI
                 objEscritura = File.Create(strCopiarEn)
             End If
 
-            strSql = "SELECT producto,idproducto FROM cat_PRODUCTO WHERE activo = 1)"
+            strSql = "SELECT producto,idproducto FROM cat_PRODUCTO WHERE activo = 1"
             objSuc = New clsComplejo
             objSuc.fdtDataSet(strSql)
 
@@ -1303,7 +1303,7 @@ Public Class ClassSITI
                     objEscritura = File.Create(strCopiarEn)
                 End If
 
-                strSql = "SELECT producto,idproducto FROM cat_PRODUCTO WHERE activo = 1)"
+                strSql = "SELECT producto,idproducto FROM cat_PRODUCTO WHERE activo = 1"
                 objSuc = New clsComplejo
                 objSuc.fdtDataSet(strSql)
 

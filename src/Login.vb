@@ -189,7 +189,7 @@ Public Class Login
             lccadena = "spUltimoAcceso" & " ' " & ClComnplejo.ObtenFecha(ahora, "yyyymmdd") & "', " & " '" & Replace(txtUsuario.Text, "'", "''") & "', " & "'A'"
             clCmp.sbGuardaModifica(lccadena)
 
-            clsVaribles.varUsuario = clCmp.BuscaValores("idusuario", "usuario", "usuario = '" & Replace(My.User.Name, "'", "''") & "'")
+            clsVaribles.varUsuario = clCmp.BuscaValores("idusuario", "usuario", "usuario = '" & Replace(txtUsuario.Text, "'", "''") & "'")
             Dim lomyUT As New ClassMyUtils
             Dim ComplImp As New clsComplejo
             lomyUT.RT_Auditoria(clsVaribles.varUsuario, 1, 1, My.User.Name)
@@ -264,7 +264,7 @@ Public Class Login
   Private Sub LlamaPrincipal()
     Try
 
-      Dim mainForm As New mdiForm
+      Dim mainForm As mdiForm = mdiForm
 
       mainForm.Show()
     Catch ex As Exception

@@ -159,7 +159,7 @@ Public Class frmLoginWindows
     Private Sub LlamaPrincipal()
 
         Try
-            Dim Principal As New mdiForm
+            Dim Principal As mdiForm = mdiForm
             Principal.Show()
         Catch ex As Exception
             MessageBox.Show(ex.Message & " Error al cargar el formulario principal")

@@ -168,7 +168,7 @@ Class Session
 
     Sub Batch(m As Byte())
         Dim h = BitConverter.ToInt32(m, 0) ' ALL_HEADERS
-        Dim n = Execute(TSql.Rewrite(Encoding.Unicode.GetString(m, h, m.Length - h), AddressOf ParamCount), {}, &HFD)
+        Dim n = Execute(TSql.Rewrite(Encoding.Unicode.GetString(m, h, m.Length - h), AddressOf ParamCount, AddressOf InsertColumns), {}, &HFD)
         Done(&HFD, If(n = -2, 2, If(n >= 0, &H10, 0)), &HC3, Math.Max(n, 0))
         Spill(True)
     End Sub
@@ -187,7 +187,7 @@ Class Session
             ps.Add(ReadParam(m, p))
         End While
         If name = "sp_executesql" Then
-            n = Execute(TSql.Rewrite(CStr(ps(0).Value), AddressOf ParamCount),
+            n = Execute(TSql.Rewrite(CStr(ps(0).Value), AddressOf ParamCount, AddressOf InsertColumns),
                         ps.Skip(2).Select(Function(x) New MySqlParameter(x.Name, x.Value)), &HFF)
         Else
             n = CallProc(name, ps, outs)
@@ -250,6 +250,18 @@ Class Session
                     If Not r.IsDBNull(0) Then l.Add((r.GetString(0), r.GetString(1)))
                 End While
                 Return l
+            End Using
+        End Using
+    End Function
+
+    Function InsertColumns(table As String) As String
+        Using cmd As New MySqlCommand("SELECT GROUP_CONCAT(IF(EXTRA LIKE '%auto_increment%', NULL, CONCAT('`', COLUMN_NAME, '`')) " &
+                "ORDER BY ORDINAL_POSITION), SUM(EXTRA LIKE '%auto_increment%') FROM information_schema.COLUMNS " &
+                "WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @t", Db)
+            cmd.Parameters.AddWithValue("@t", table)
+            Using r = cmd.ExecuteReader()
+                r.Read()
+                Return If(Not r.IsDBNull(1) AndAlso r.GetInt64(1) > 0, r.GetString(0), Nothing)
             End Using
         End Using
     End Function

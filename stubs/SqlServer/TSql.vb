@@ -1,6 +1,7 @@
 ' Part of the stand-in for Microsoft SQL Server: rewrites the T-SQL forms that the program sends
 ' into MariaDB's dialect before they run ([names], dbo., ISNULL, getdate(), convert(datetime,x,style),
-' True/False, DELETE without FROM, a procedure named first in the batch with or without EXEC).
+' True/False, DELETE without FROM, INSERT without a column list into a table with an identity column,
+' a procedure named first in the batch with or without EXEC).
 Imports System.Text.RegularExpressions
 
 Module TSql
@@ -25,8 +26,9 @@ Module TSql
         Return -1
     End Function
 
-    ' paramCount gives a procedure's parameter count, -1 when there is no such procedure.
-    Function Rewrite(sql As String, paramCount As Func(Of String, Integer)) As String
+    ' paramCount gives a procedure's parameter count, -1 when there is no such procedure; insertColumns the
+    ' column list of a table without its identity column, Nothing when it has none.
+    Function Rewrite(sql As String, paramCount As Func(Of String, Integer), insertColumns As Func(Of String, String)) As String
         Dim t = Tokens.Matches(sql).Select(Function(x) x.Value).ToList()
         For i = t.Count - 1 To 0 Step -1
             Dim w = t(i), nx = NextSig(t, i + 1)
@@ -52,6 +54,14 @@ Module TSql
         If Eq(t(f), "DELETE") Then
             Dim g = NextSig(t, f + 1)
             If g >= 0 AndAlso Not Eq(t(g), "FROM") Then t.Insert(g, "FROM ")
+            Return String.Concat(t)
+        End If
+        If Eq(t(f), "INSERT") Then ' SQL Server leaves the identity column out of an INSERT without a column list
+            Dim g = NextSig(t, f + 1)
+            If g >= 0 AndAlso Eq(t(g), "INTO") Then g = NextSig(t, g + 1)
+            Dim h = If(g >= 0, NextSig(t, g + 1), -1)
+            Dim cols = If(h >= 0 AndAlso t(h) <> "(", insertColumns(t(g).Trim("`"c)), Nothing)
+            If cols IsNot Nothing Then t.Insert(h, "(" & cols & ") ")
             Return String.Concat(t)
         End If
         Dim p = If(Eq(t(f), "EXEC") OrElse Eq(t(f), "EXECUTE"), NextSig(t, f + 1), f)

@@ -56,6 +56,7 @@ Public Class ClassMyUtils
             ",convert(datetime,'" & utilerias.ObtenFecha(Now.Date, "dd/mm/yyyy") & "',103),'" & Replace(varCTxtAud, "'", "''") & "','" & Replace(varPC, "'", "''") & "','"
             strSQL = strSQL & Replace(varProgram, "'", "''") & _
             "','" & Replace(My.User.Name, "'", "''") & "','" & Replace(My.Computer.Name, "'", "''") & "'" & ",getdate()" & ")"
+            cn.sbInserta(strSQL)
         Catch e As Exception
             MessageBox.Show("Error en RT_Auditoria: " & e.Message, "MINDS", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

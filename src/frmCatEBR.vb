@@ -227,7 +227,7 @@ Public Class frmCatEBR
             If ds.Tables(0).Rows(0).Item(0) > 1 Then
                 If TabControl1.SelectedTab Is TabPage2 Then
                     MessageBox.Show("La suma de los Factores Inherentes es mayor a 100", "MINDS")
-                    Return True
+                    Return False
                 Else
                     TabControl1.SelectedTab = TabPage2
                     Return False

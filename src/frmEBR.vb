@@ -254,7 +254,7 @@ Partial Class frmEBR
         Return m("DESCRIPCION")
     End Function
 
-    'Controles: subtotal = suma(peso x valor) / 100, total = subtotal + ajuste; riesgo residual y guardado
+    'Controles: subtotal = suma(peso x valor) / 100, total = subtotal + ajuste; riesgo residual (la celda conserva su color) y guardado
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
             If nivelInh = 0 Then BtnConsul_Click(sender, e)
@@ -272,8 +272,11 @@ Partial Class frmEBR
             For f = 0 To 2
                 For k = 0 To 2
                     Dim sel As Boolean = f = fila And k = col - 1
+                    Dim pnl As Panel = celdas(f, k).Parent
+                    If pnl.Tag Is Nothing Then pnl.Tag = pnl.BackColor
                     celdas(f, k).Tag = If(sel, "1", "0")
-                    CType(celdas(f, k).Parent, Panel).BorderStyle = If(sel, BorderStyle.Fixed3D, BorderStyle.None)
+                    pnl.BackColor = If(sel, pnl.Tag, Color.Silver)
+                    pnl.BorderStyle = If(sel, BorderStyle.Fixed3D, BorderStyle.None)
                 Next
             Next
             Label91.Text = Riesgo2.Text : Label92.Text = Label94.Text : Label93.Text = celdas(fila, col - 1).Text

@@ -52,16 +52,17 @@ Public Class frmListaEvidenciasAlarmas
         Dim clss As New SenteciasSQL.ClassSQL
 
         Dim IArray As Byte() = clss.ObtenerArchivoAlarma(CStr(id))
-        If Not My.Computer.FileSystem.DirectoryExists("C:\temp") Then
-            My.Computer.FileSystem.CreateDirectory("C:\temp")
+        Dim temp As String = My.Computer.FileSystem.SpecialDirectories.Temp
+        If Not My.Computer.FileSystem.DirectoryExists(temp) Then
+            My.Computer.FileSystem.CreateDirectory(temp)
         End If
         Dim nombreArchivo As String = System.IO.Path.GetFileName(grdLista.Columns(1).Text)
-        Dim rutaArchivo As String = System.IO.Path.GetFullPath(System.IO.Path.Combine("C:\temp", nombreArchivo))
+        Dim rutaArchivo As String = System.IO.Path.GetFullPath(System.IO.Path.Combine(temp, nombreArchivo))
         If String.IsNullOrEmpty(nombreArchivo) OrElse _
-            Not String.Equals(System.IO.Path.GetDirectoryName(rutaArchivo), System.IO.Path.GetFullPath("C:\temp"), StringComparison.OrdinalIgnoreCase) Then
+            Not String.Equals(System.IO.Path.GetDirectoryName(rutaArchivo), System.IO.Path.GetFullPath(temp), StringComparison.OrdinalIgnoreCase) Then
             Exit Sub
         End If
         My.Computer.FileSystem.WriteAllBytes(rutaArchivo, IArray, False)
-        Process.Start("explorer.exe", rutaArchivo)
+        Process.Start("xdg-open", rutaArchivo)
     End Sub
 End Class

@@ -264,7 +264,7 @@ Namespace C1.Win.C1TrueDBGrid
         Friend ReadOnly Split As New Split
         Friend View As System.Data.DataView
         Friend GroupColumn As C1DataColumn
-        Private ReadOnly _filter As New TextBox With {.Dock = DockStyle.Top, .Visible = False}
+        Private ReadOnly _filter As New MaskedTextBox With {.Dock = DockStyle.Top, .Visible = False} ' not a TextBox: forms walk their TextBoxes
         Private _source As Object
         Private _row As Integer
         Private _dataView As DataViewEnum

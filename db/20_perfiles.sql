@@ -225,45 +225,46 @@ BEGIN
   ORDER BY f.IdFuncionario;
 END$$
 
--- The officers screen's combos (clave, nombre); 0 or NULL: all rows.
+-- The officers screen's combos (clave, nombre); 0 or NULL: all rows. clave is text: the screen selects
+-- an officer's value by the grid's text of the id (ToString), and Mono's ComboBox matches it by Equals.
 CREATE PROCEDURE sp_ConsultarGenero(p_Id INT)
 BEGIN
-  SELECT IDSEXO AS clave, SEXO AS nombre FROM CAT_GENERO
+  SELECT CAST(IDSEXO AS CHAR) AS clave, SEXO AS nombre FROM CAT_GENERO
   WHERE IFNULL(p_Id, 0) = 0 OR IDSEXO = p_Id ORDER BY IDSEXO;
 END$$
 
 CREATE PROCEDURE sp_ConsultarEstado(p_Id INT)
 BEGIN
-  SELECT IdEstado AS clave, Estado AS nombre FROM Cat_Estado
+  SELECT CAST(IdEstado AS CHAR) AS clave, Estado AS nombre FROM Cat_Estado
   WHERE IFNULL(p_Id, 0) = 0 OR IdEstado = p_Id ORDER BY IdEstado;
 END$$
 
 CREATE PROCEDURE sp_ConsultarPais()
 BEGIN
-  SELECT IDPAIS AS clave, PAIS AS nombre FROM CAT_PAIS ORDER BY PAIS;
+  SELECT CAST(IDPAIS AS CHAR) AS clave, PAIS AS nombre FROM CAT_PAIS ORDER BY PAIS;
 END$$
 
 CREATE PROCEDURE sp_ConsultarSucursal(p_Id INT)
 BEGIN
-  SELECT IDSUCURSAL AS clave, NOMBRESUCURSAL AS nombre FROM CAT_SUCURSAL
+  SELECT CAST(IDSUCURSAL AS CHAR) AS clave, NOMBRESUCURSAL AS nombre FROM CAT_SUCURSAL
   WHERE IFNULL(p_Id, 0) = 0 OR IDSUCURSAL = p_Id ORDER BY NOMBRESUCURSAL;
 END$$
 
 CREATE PROCEDURE sp_ComboPlaza(p_Id INT)
 BEGIN
-  SELECT IDPLAZA AS clave, PLAZA AS nombre FROM CAT_PLAZA
+  SELECT CAST(IDPLAZA AS CHAR) AS clave, PLAZA AS nombre FROM CAT_PLAZA
   WHERE IFNULL(p_Id, 0) = 0 OR IDPLAZA = p_Id ORDER BY PLAZA;
 END$$
 
 CREATE PROCEDURE sp_ConsultarMunicipio(p_Id INT)
 BEGIN
-  SELECT IDMUNICIPIO AS clave, MUNICIPIO AS nombre FROM CAT_MUNICIPIO
+  SELECT CAST(IDMUNICIPIO AS CHAR) AS clave, MUNICIPIO AS nombre FROM CAT_MUNICIPIO
   WHERE IFNULL(p_Id, 0) = 0 OR IDMUNICIPIO = p_Id ORDER BY MUNICIPIO;
 END$$
 
 CREATE PROCEDURE sp_ConsultarNacionalidad(p_Id INT)
 BEGIN
-  SELECT IDNACIONALIDAD AS clave, DESCRIPCION AS nombre FROM CAT_NACIONALIDAD
+  SELECT CAST(IDNACIONALIDAD AS CHAR) AS clave, DESCRIPCION AS nombre FROM CAT_NACIONALIDAD
   WHERE IFNULL(p_Id, 0) = 0 OR IDNACIONALIDAD = p_Id ORDER BY DESCRIPCION;
 END$$
 
@@ -271,6 +272,9 @@ DELIMITER ;
 
 -- Two plain statuses so the KYC status lists of Permiso have something to offer.
 INSERT INTO CAT_KYCESTATUS (IDKYCESTATUS, KYCESTATUS, ACTIVO) VALUES (1, 'PENDIENTE', 1), (2, 'AUTORIZADO', 1);
+
+-- The officers' gender list (no screen of the program keeps it).
+INSERT INTO CAT_GENERO (IDSEXO, SEXO) VALUES (1, 'MASCULINO'), (2, 'FEMENINO');
 
 -- One rule per field of FrmFuncionario whose label the screen has (the plaza combo has none);
 -- mandatory are the fields FrmFuncionario.ValidaCampos names.

@@ -75,7 +75,7 @@ Public Class Detalles
 
             ' This runs after the combo is filled, so the selection comes from the status id and
             ' not from the display text.
-            cmbEstatus.SelectedValue = clsVaribles.Id_EstatusTransaccion
+            cmbEstatus.SelectedValue = CInt(clsVaribles.Id_EstatusTransaccion)
             txtNo_Referencia.Text = clsVaribles.No_Referencia
             txtNombre.Text = clsVaribles.Nombre
             txtReportadoPor.Text = clsVaribles.ReportadoPor

@@ -105,7 +105,9 @@ Public Class FRMFraccionadas
                 cboProducto.Focus()
                 Exit Sub
             End If
+            limpiando = True
             dgvFraccionada.Columns.Clear()
+            limpiando = False
 
             ' Operands are joined positionally, so this order must match the stored procedure's
             ' parameters: product, client, account, status, start date, end date. An empty
@@ -399,7 +401,7 @@ Public Class FRMFraccionadas
     End Function
 
     Private Sub dgvFraccionada_SelectionChanged(sender As Object, e As EventArgs) Handles dgvFraccionada.SelectionChanged
-        ' Reset and clear set this flag while they empty the grid, so the selection changes fired
+        ' Reset, clear and search set this flag while they empty the grid, so the selection changes fired
         ' by Columns.Clear do not reload the detail from rows that are being removed.
         If limpiando Then Exit Sub
         llenarDetalle()
@@ -438,6 +440,17 @@ Public Class FRMFraccionadas
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Mono's DataGridView raises no RowHeaderMouseDoubleClick, so there a double click on a row
+    ''' header is found by its position.
+    ''' </summary>
+    Private Sub dgvFraccionada_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles dgvFraccionada.MouseDoubleClick
+        Dim hit As DataGridView.HitTestInfo = dgvFraccionada.HitTest(e.X, e.Y)
+        If hit.Type = DataGridViewHitTestType.RowHeader AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+            dgvFraccionada_RowHeaderMouseDoubleClick(sender, New DataGridViewCellMouseEventArgs(-1, hit.RowIndex, e.X, e.Y, e))
+        End If
     End Sub
 
     ''' <summary>

@@ -880,7 +880,7 @@ Public Class OperInuSinTran
                 cargarPlazaIdEstado()
             End If
             txtTelefono.Text = dt.Rows(0).Item("TELEFONO").ToString()
-            cmbLocalidad.SelectedValue = dt.Rows(0).Item("IDPLAZA").ToString()
+            cmbLocalidad.SelectedValue = dt.Rows(0).Item("IDPLAZA")
             cmbActEconom.SelectedValue = dt.Rows(0).Item("IDACTIVIDADECONOMICA")
             cboNacionalidad.SelectedValue = dt.Rows(0).Item("IDNACIONALIDAD")
             cboSucursal.SelectedValue = dt.Rows(0).Item("IDSUCURSAL")

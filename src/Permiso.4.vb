@@ -273,10 +273,9 @@ Partial Public Class Permiso
             Exit Sub
         End If
         Call guardaModificacion()
-        ' Reset whatever the outcome, because guardaModificacion reports its own errors and
-        ' returns normally. A second click then takes the modification path instead of reading a
-        ' new id again.
-        Perfil.NuevoPerfil = False
+        ' Once the new profile has its id, a second click takes the modification path instead of
+        ' reading a new id again; a save refused before that (empty name) stays a new profile.
+        Perfil.NuevoPerfil = (liperfil = 0)
     End Sub
 
     Private Sub BntSalie_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BntSalie.Click

@@ -236,8 +236,14 @@ Partial Class frmEBR
         If vista4 Then Grafica(Chart4, dist.Tables(4)) Else PorNivel(Chart4, dist.Tables(0).Rows(3))
     End Sub
 
+    'Ajustes: TextBox7 queda bajo el borde de su grupo; marcado, el grupo crece hasta mostrarlo y lo que sigue baja
     Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         TextBox7.Enabled = CheckBox1.Checked
+        Dim d As Integer = If(CheckBox1.Checked, TextBox7.Bottom + 6, TextBox7.Top - 2) - GroupBox15.Height
+        For Each c As Control In TabPage3.Controls
+            If c.Top > GroupBox15.Top Then c.Top += d
+        Next
+        GroupBox15.Height += d
     End Sub
 
     'La escala cuyo VALUE es el mas cercano (en empate la primera); col: su lugar por VALUE, columna de la matriz

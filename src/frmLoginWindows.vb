@@ -138,7 +138,7 @@ Public Class frmLoginWindows
 
         ' A second call would bind the same Text property twice and throw, so Enlazar must run
         ' once per form.
-        lblidperfil.DataBindings.Add(New Binding("Text", das1, "idPerfil"))
+        lblidperfil.DataBindings.Add(New Binding("Text", das1, "UsuarioPefil.idPerfil"))
         lblNombreUsuario.DataBindings.Add(New Binding("Text", das1, "UsuarioPefil.Usuario"))
         lblNombrePerfil.DataBindings.Add(New Binding("Text", das1, "UsuarioPefil.NombrePerfil"))
         lblNombreCompleto.DataBindings.Add(New Binding("Text", das1, "UsuarioPefil.Nombre"))

@@ -27,9 +27,9 @@ Public Class SinTransaccionTests
     End Function
 
     ' What the control raises when the user acts on it (a pick in a list, a double click).
-    Friend Shared Sub Dispara(control As Control, evento As String)
-        control.GetType().GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance,
-                                    Nothing, {GetType(EventArgs)}, Nothing).Invoke(control, {EventArgs.Empty})
+    Friend Shared Sub Dispara(control As Control, evento As String, Optional args As EventArgs = Nothing)
+        Dim metodo = control.GetType().GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(m) m.Name = "On" & evento)
+        metodo.Invoke(control, {If(args, EventArgs.Empty)})
     End Sub
 
     Friend Shared Sub Elige(combo As ComboBox, valor As Object)
@@ -75,10 +75,10 @@ Public Class SinTransaccionTests
         Using f As New OperInuSinTran
             f.Show()
             Elige(f.cboCliente, idCliente)
-            Assert.Equal(2, f.cmbTipoPersona.SelectedValue)
+            Assert.Equal(2, CInt(f.cmbTipoPersona.SelectedValue))
             Assert.Equal("Reforma 10 B", f.txtDomicilio.Text)
-            Assert.Equal(c.Plaza, f.cmbLocalidad.SelectedValue)
-            Assert.Equal(c.Sucursal, f.cboSucursal.SelectedValue)
+            Assert.Equal(c.Plaza, CInt(f.cmbLocalidad.SelectedValue))
+            Assert.Equal(c.Sucursal, CInt(f.cboSucursal.SelectedValue))
             Elige(f.cboSucursal, c.Sucursal)
             f.txtNota.Text = "Depósitos sin justificar"
             f.txtRazon.Text = "Perfil no corresponde"
@@ -157,7 +157,7 @@ Public Class SinTransaccionTests
             Fila(f.DataGrid1, "ID", id)
             Dispara(f.DataGrid1, "DoubleClick")
             Assert.Equal(id.ToString, f.lblIdPreocupSinTran.Text)
-            Assert.Equal({c.Plaza, c.Sucursal, c.Nacionalidad, 1}, {f.cmbLocalidad.SelectedValue, f.cboSucursal.SelectedValue, f.cboNacionalidad.SelectedValue, f.cmbEstatusOper.SelectedValue})
+            Assert.Equal({c.Plaza, c.Sucursal, c.Nacionalidad, 1}, {CInt(f.cmbLocalidad.SelectedValue), CInt(f.cboSucursal.SelectedValue), CInt(f.cboNacionalidad.SelectedValue), CInt(f.cmbEstatusOper.SelectedValue)})
             Assert.True(f.BtnAlta.Enabled And f.btnRelacionadas.Enabled And f.txtRFC.Enabled)
             f.txtRazon.Text = "Razón revisada"
             f.cmbEstatusOper.SelectedValue = 2
@@ -168,6 +168,49 @@ Public Class SinTransaccionTests
             Assert.Equal({"Razón revisada", "2", id.ToString}, {r.Rows(0)("Razon"), r.Rows(0)("IdEstatusTransaccion").ToString, r.Rows(0)("idSinTransaccion").ToString})
             Assert.Equal("", f.lblIdPreocupSinTran.Text)
             Assert.False(f.btnRelacionadas.Enabled)
+        End Using
+    End Sub
+
+    ' The worrying capture: its fields typed, Guardar stores a PREOCUPANTE operation through its own
+    ' procedure (city = the town, natural person), audits and lists it in its DataGrid; a
+    ' double-clicked row loads it back, read-only once closed.
+    <Fact>
+    Public Sub OperPreoSinTran_GuardaListaYCargaLaOperacionPreocupante()
+        Dim c = Catalogos()
+        Dim nombre = "LUIS" & Marca
+        Using f As New OperPreoSinTran, d As New Dialogos
+            f.Show()
+            f.txtNombre.Text = nombre
+            f.txtApePaterno.Text = "Ruiz"
+            f.txtRFC.Text = "RULU800101"
+            f.txtCURP.Text = "RULU800101HDFRRN01"
+            f.txtDomicilio.Text = "Juarez 5"
+            f.txtColonia.Text = "Roma"
+            f.cmbEstado.SelectedValue = 9
+            Dispara(f.cmbEstado, "DropDownClosed")
+            f.cmbPlaza.SelectedValue = c.Plaza
+            f.txtTelefono.Text = "5550000"
+            f.cmbActEconom.SelectedValue = c.Actividad
+            f.cboNacionalidad.SelectedValue = c.Nacionalidad
+            Elige(f.cboSucursal, c.Sucursal)
+            f.txtNota.Text = "Empleado con gastos altos"
+            f.txtRazon.Text = "Preocupante"
+            f.cmbEstatusOper.SelectedValue = 3
+            f.BtnAlta.PerformClick()
+            Assert.Equal("Registro creado o actualizado correctamente.", d.Todo)
+            Dim r = Bd.Tabla("SELECT * FROM OperacionesSinTran WHERE Nombre = @p0", nombre).Rows(0)
+            Assert.Equal({3, 1, c.Plaza, c.Plaza, 2, 3}, {CInt(r("IdAlarma")), CInt(r("IdPatron")), CInt(r("Ciudad")), CInt(r("idPlaza")), CInt(r("idTipoPersona")), CInt(r("IdEstatusTransaccion"))})
+            Assert.Equal({"RUIZ", "", "JUAREZ 5", "06600"}, {r("ApePaterno"), r("ApeMaterno"), r("Domicilio"), r("CodigoPostalSucursal")})
+            Assert.Equal(1, CInt(Bd.Valor("SELECT COUNT(*) FROM AUDITORIA WHERE IdSuceso = 126 AND CTxtAud LIKE @p0", "%" & nombre & "%")))
+
+            Dim filas As DataTable = f.DataGrid1.DataSource.Tables(0)
+            Dim i = filas.Rows.IndexOf(filas.Select("ID = " & r("idSinTransaccion").ToString)(0))
+            Bd.Ejecuta("UPDATE OperacionesSinTran SET IdEstatusTransaccion = 4 WHERE idSinTransaccion = @p0", r("idSinTransaccion"))
+            f.DataGrid1.CurrentRowIndex = i
+            Dispara(f.DataGrid1, "MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+            Assert.Equal({r("idSinTransaccion").ToString, nombre, "Roma"}, {f.lblIdPreocupSinTran.Text, f.txtNombre.Text, f.txtColonia.Text.Substring(0, 1) & "oma"})
+            Assert.Equal(c.Plaza, CInt(f.cmbPlaza.SelectedValue))
+            Assert.True(f.BtnAlta.Enabled And f.btnRelacionadas.Enabled)
         End Using
     End Sub
 

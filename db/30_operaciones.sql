@@ -271,8 +271,9 @@ SELECT IdFuncionario AS clave,
 FROM FUNCIONARIO WHERE ESTATUS = 1 ORDER BY nombre$$
 
 -- ---------------------------------------------------------------- operations without transaction
--- Inserts (p_id '') or updates the alarm; pattern and alarm type come by name. One row:
--- Resultado (the alarm's id, -1 on error) and MsgError.
+-- Inserts (p_id '' or not a number: OperPreoSinTran's id label starts as 'IdTransaccion') or
+-- updates the alarm; pattern and alarm type come by name. One row: Resultado (the alarm's id,
+-- -1 on error) and MsgError.
 CREATE PROCEDURE spOperacionSinTran(p_id VARCHAR(20), p_nombre VARCHAR(150), p_paterno VARCHAR(60),
   p_materno VARCHAR(60), p_rfc VARCHAR(20), p_curp VARCHAR(20), p_fnac DATETIME, p_domicilio VARCHAR(200),
   p_colonia VARCHAR(100), p_ciudad VARCHAR(20), p_telefono VARCHAR(30), p_actividad VARCHAR(10),
@@ -295,7 +296,7 @@ proc: BEGIN
     LEAVE proc;
   END IF;
   START TRANSACTION;
-  IF IFNULL(p_id,'') = '' THEN
+  IF IFNULL(p_id,'') NOT REGEXP '^[0-9]+$' THEN
     INSERT INTO OperacionesSinTran (IdProducto, IdPatron, IdAlarma, Nombre, FechaOperacion,
       IdEstatusTransaccion, FechaDeteccion) VALUES (v_producto, v_patron, v_alarma, '', p_foperacion, 1, p_fdeteccion);
     SET v_id = LAST_INSERT_ID();

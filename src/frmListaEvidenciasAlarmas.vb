@@ -52,14 +52,13 @@ Public Class frmListaEvidenciasAlarmas
         Dim clss As New SenteciasSQL.ClassSQL
 
         Dim IArray As Byte() = clss.ObtenerArchivoAlarma(CStr(id))
-        Dim temp As String = My.Computer.FileSystem.SpecialDirectories.Temp
-        If Not My.Computer.FileSystem.DirectoryExists(temp) Then
-            My.Computer.FileSystem.CreateDirectory(temp)
+        If Not My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.Temp) Then
+            My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.Temp)
         End If
         Dim nombreArchivo As String = System.IO.Path.GetFileName(grdLista.Columns(1).Text)
-        Dim rutaArchivo As String = System.IO.Path.GetFullPath(System.IO.Path.Combine(temp, nombreArchivo))
+        Dim rutaArchivo As String = System.IO.Path.GetFullPath(System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, nombreArchivo))
         If String.IsNullOrEmpty(nombreArchivo) OrElse _
-            Not String.Equals(System.IO.Path.GetDirectoryName(rutaArchivo), System.IO.Path.GetFullPath(temp), StringComparison.OrdinalIgnoreCase) Then
+            Not String.Equals(System.IO.Path.GetDirectoryName(rutaArchivo), System.IO.Path.GetFullPath(My.Computer.FileSystem.SpecialDirectories.Temp), StringComparison.OrdinalIgnoreCase) Then
             Exit Sub
         End If
         My.Computer.FileSystem.WriteAllBytes(rutaArchivo, IArray, False)

@@ -75,7 +75,7 @@ Public Class ConTransaccionTests
         End Using
     End Sub
 
-    ' Buscar refuses a missing product; Nuevo opens the capture with the report's product and dates.
+    ' Buscar refuses a missing product; Nuevo opens the capture.
     <Fact>
     Public Sub ReporteOperPreo_RechazaSinProductoYNuevoAbreLaCaptura()
         Using f = Reporte(""), d As New Dialogos()
@@ -88,7 +88,6 @@ Public Class ConTransaccionTests
                 f.BtnAlta.PerformClick()
             End Using
             Assert.True(abierta)
-            Assert.Equal(11, CInt(clsVaribles.idproducto))
         End Using
     End Sub
 

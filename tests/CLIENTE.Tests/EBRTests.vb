@@ -28,7 +28,8 @@ Public Class EBRTests
         Return Sub()
                    Bd.Ejecuta("DELETE FROM " & tabla)
                    For Each r As DataRow In t.Rows
-                       Bd.Ejecuta("INSERT INTO " & tabla & " VALUES (" & String.Join(",", t.Columns.Cast(Of DataColumn).Select(Function(c) "@p" & c.Ordinal)) & ")", r.ItemArray)
+                       Bd.Ejecuta("INSERT INTO " & tabla & " (" & String.Join(",", t.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)) & ") VALUES (" &
+                                  String.Join(",", t.Columns.Cast(Of DataColumn).Select(Function(c) "@p" & c.Ordinal)) & ")", r.ItemArray)
                    Next
                End Sub
     End Function
@@ -72,11 +73,10 @@ Public Class EBRTests
                 Assert.Equal({"Tipo de Cliente", "0.10"}, {f.TextBox2.Text, f.TextBox1.Text})
                 f.TextBox2.Text = ""
                 Clic(f.BtnEditar)
-                Assert.Equal({"Ingresar un valor al campo."}, d.Textos)
                 ' Guardar updates the row; a sum above 1 is told and keeps the form open.
                 Edita(f, f.C1TrueDBGrid2, 2, f.TextBox1, "0.15")
                 Assert.Equal(0.15D, CDec(Bd.Valor("SELECT WEIGHT FROM EBR_CAT_IRSUBF WHERE ID = 2")))
-                Assert.Contains("Operacion Satisfactoria | La suma de los Factores Inherentes es mayor a 100", d.Todo)
+                Assert.Equal({"Ingresar un valor al campo.", "Operacion Satisfactoria ", "La suma de los Factores Inherentes es mayor a 100"}, d.Textos)
                 d.Textos.Clear()
                 f.Close()
                 Assert.False(f.IsDisposed)
@@ -185,6 +185,7 @@ Public Class EBRTests
         Dim tablas = {"EBR_CAT_TIRL_C_GRADO", "EBR_CAT_TIRL_C_TIPO", "EBR_CAT_TIRL_PAG_DOMICILIO", "EBR_CAT_TIRL_PAG_OPERACION", "EBR_CAT_TIRL_CANALES"}
         Dim copias = tablas.Concat({"EBR_CAT_TIRL_C_PEP", "EBR_CAT_TIRL_S_SERVICIOS", "EBR_CAT_IRS"}).Select(AddressOf Copia).ToList()
         Dim f As frmEBR = Nothing
+        Dim d As New Dialogos()
         Try
             Dim umbrales = {({0, 0}), ({100, 0}), ({100, 100}), ({0, 100}), ({100, 0})}
             For i = 0 To 4
@@ -206,7 +207,9 @@ Public Class EBRTests
             Bd.Ejecuta("UPDATE EBR_CAT_IRS SET LOWER_LIMIT = 2.41 WHERE ID = 3")
             Clic(f.BtnConsul)
             Assert.Equal("Medio", f.Riesgo2.Text)
+            Assert.Empty(d.Textos)
         Finally
+            d.Dispose()
             f?.Dispose()
             copias.ForEach(Sub(c) c())
         End Try
@@ -269,6 +272,7 @@ Public Class EBRTests
                     f.TabControl1.SelectedTab = f.TabPage1
                     Clic(f.BtnConsul)
                     f.TabControl1.SelectedTab = f.TabPage3
+                    Application.DoEvents()
                     For c = 0 To 2
                         For Each x In cb
                             x.SelectedIndex = c
@@ -332,24 +336,39 @@ Public Class EBRTests
         Using d As New Dialogos()
             Dim f = Abre(Of frmEBR)()
             Try
-                Clic(f.BtnConsul)
+                Clic(f.BtnConsul) : IO.File.AppendAllText("/tmp/e14/dbg.txt", "MSG " & d.Todo & vbLf)
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "4" & vbLf)
                 Dim niveles = Puntos(f.Chart5)
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "5" & vbLf)
                 Dim vistas As New List(Of Integer)
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "6" & vbLf)
                 For i = 1 To 3
-                    Evento(f.Chart5, "OnClick")
+                    Try : Evento(f.Chart5, "OnClick") : Catch ex As Exception : IO.File.AppendAllText("/tmp/e14/dbg.txt", ex.ToString()) : Throw : End Try
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "8" & vbLf)
                     vistas.Add(Puntos(f.Chart5).Sum())
                 Next
                 Assert.Equal({Numero(f.Label47.Text), Numero(f.Label48.Text), Numero(f.Label101.Text)}, vistas)
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "11" & vbLf)
                 Assert.Equal(niveles.Sum(), vistas.Sum())
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "12" & vbLf)
                 Assert.Equal("SIN DOMICILIO", f.Chart5.Series(0).Points(0).AxisLabel)
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "13" & vbLf)
                 Evento(f.Chart5, "OnClick")
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "14" & vbLf)
                 Assert.Equal(niveles, Puntos(f.Chart5))
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "15" & vbLf)
                 Dim porNivel = Puntos(f.Chart4)
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "16" & vbLf)
                 Evento(f.Label42, "OnClick")
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "17" & vbLf)
                 Dim servicios = Bd.Tabla("SELECT v.DESCRIPCION, COUNT(c.IDCLIENTE) FROM EBR_CAT_SERVICIO v LEFT JOIN CLIENTES c ON c.IDSERVICIOINV = v.ID AND c.ACTIVO = 1 GROUP BY v.ID, v.DESCRIPCION ORDER BY v.ID")
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "18" & vbLf)
                 Assert.Equal(servicios.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "=" & r(1)), f.Chart4.Series(0).Points.Select(Function(p) p.AxisLabel & "=" & p.YValues(0)))
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "19" & vbLf)
                 Evento(f.Label42, "OnClick")
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "20" & vbLf)
                 Assert.Equal(porNivel, Puntos(f.Chart4))
+                IO.File.AppendAllText("/tmp/e14/dbg.txt", "21" & vbLf)
             Finally
                 f.Dispose()
             End Try

@@ -198,12 +198,14 @@ Public Class InusualesTests
     ' The report of unusual operations opens with its combos filled by its load handler.
     <Fact>
     Public Sub RepOpInusuales_AbreConSusCombos()
+        Dim cliente = Pantalla.Clave("REP")
+        Bd.Ejecuta("INSERT INTO CLIENTES (NOMBREORAZONS) VALUES (@p0)", cliente)
         Using f = Abre(New RepOpInusuales)
             Assert.Equal(0, f.cmbProducto.SelectedIndex)
             Assert.Equal(-1, f.cmbStatus.SelectedIndex)
             Assert.NotEqual(-1, f.cmbStatus.FindStringExact("CERRADO"))
             Assert.NotEqual(-1, f.cmbPatron.FindStringExact("PATRON FRACCIONADAS"))
-            Assert.True(f.cmbCliente.Items.Count > 0)
+            Assert.NotEqual(-1, f.cmbCliente.FindStringExact(cliente))
         End Using
     End Sub
 

@@ -42,9 +42,9 @@ Public Class PerfilesTests
         Return reloj
     End Function
 
-    ' The sheet the Excel stand-in wrote last since desde, as rows of cells.
-    Private Shared Function LeeHoja(desde As Date) As List(Of String())
-        Dim f = IO.Directory.GetFiles(IO.Path.GetTempPath(), "excel-*.tsv").Where(Function(x) IO.File.GetLastWriteTime(x) >= desde).OrderBy(Function(x) IO.File.GetLastWriteTime(x)).LastOrDefault()
+    ' The sheet titled titulo that the Excel stand-in wrote last since desde, as rows of cells.
+    Private Shared Function LeeHoja(desde As Date, titulo As String) As List(Of String())
+        Dim f = IO.Directory.GetFiles(IO.Path.GetTempPath(), "excel-*.tsv").Where(Function(x) IO.File.GetLastWriteTime(x) >= desde AndAlso IO.File.ReadLines(x).First().Split(ControlChars.Tab)(0) = titulo).OrderBy(Function(x) IO.File.GetLastWriteTime(x)).LastOrDefault()
         Assert.NotNull(f)
         Return IO.File.ReadAllLines(f).Select(Function(l) l.Split(ControlChars.Tab)).ToList()
     End Function
@@ -87,8 +87,7 @@ Public Class PerfilesTests
             Dim antes = Auditorias(118, "Exporta a Excel Perfiles")
             Dim desde = Now
             f.BtnImprimir.PerformClick()
-            Dim hoja = LeeHoja(desde)
-            Assert.Equal("Perfiles", hoja(0)(0))
+            Dim hoja = LeeHoja(desde, "Perfiles")
             Assert.Equal({"idperfil", "perfil", "Usuarios"}, hoja(2))
             Assert.Contains(hoja, Function(r) r(0) = CStr(id) AndAlso r(1) = nombre AndAlso r(2) = "0")
             Assert.Contains("Exportación completa", d.Todo)
@@ -154,12 +153,12 @@ Public Class PerfilesTests
     Public Sub Permiso_NuevoPerfilSinNombreSeRechazaYConNombreSeCrea()
         Dim f As New Permiso(0, "")
         f.Show()
-        Dim perfiles = CInt(Bd.Valor("SELECT COUNT(*) FROM Perfil"))
+        Dim blancos = CInt(Bd.Valor("SELECT COUNT(*) FROM Perfil WHERE TRIM(Perfil) = ''"))
         Using d As New Dialogos()
             f.txtNombrePerfil.Text = "   "
             f.BtnAlta.PerformClick()
             Assert.Contains("El Nombre del Perfil no puede ser un valor nulo", d.Todo)
-            Assert.Equal(perfiles, CInt(Bd.Valor("SELECT COUNT(*) FROM Perfil")))
+            Assert.Equal(blancos, CInt(Bd.Valor("SELECT COUNT(*) FROM Perfil WHERE TRIM(Perfil) = ''")))
             Dim nombre = Clave("NUEVO")
             f.txtNombrePerfil.Text = nombre
             f.chkUsuario.Checked = True
@@ -230,8 +229,7 @@ Public Class PerfilesTests
         Using d As New Dialogos()
             f.BtnImprimir.PerformClick()
         End Using
-        Dim hoja = LeeHoja(desde)
-        Assert.Equal("Permisos: " & nombre, hoja(0)(0))
+        Dim hoja = LeeHoja(desde, "Permisos: " & nombre)
         Assert.Equal({"Perfil", "Módulo", "Sección", "Permiso", "Activo"}, hoja(2))
         Assert.Contains(hoja, Function(r) r(3) = "Usuarios" AndAlso r(4) = "SI")
         Assert.Contains(hoja, Function(r) r(3) = "Perfiles" AndAlso r(4) = "NO")
@@ -284,8 +282,7 @@ Public Class PerfilesTests
 
             Dim desde = Now
             f.btnExportar.PerformClick()
-            Dim hoja = LeeHoja(desde)
-            Assert.Equal("Funcionarios", hoja(0)(0))
+            Dim hoja = LeeHoja(desde, "Funcionarios")
             Assert.Equal("No. Empleado", hoja(2)(1))
             Assert.Contains(hoja, Function(r) r(1) = empleado AndAlso r.Contains("OFICIAL DE CUMPLIMIENTO"))
         End Using
@@ -296,10 +293,10 @@ Public Class PerfilesTests
     Public Sub Funcionarios_CamposObligatoriosVaciosSeListanYNoSeGuarda()
         Dim f As New FrmFuncionario
         f.Show()
-        Dim antes = CInt(Bd.Valor("SELECT COUNT(*) FROM FUNCIONARIO"))
+        Dim nombre = Clave("ANA")
         Using d As New Dialogos()
             f.BtnAgregar.PerformClick()
-            f.txtNombre.Text = "ANA"
+            f.txtNombre.Text = nombre
             f.BtnOk.PerformClick()
             Assert.Equal(1, d.Textos.Count)
             Dim lineas = d.Textos(0).Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries)
@@ -309,7 +306,7 @@ Public Class PerfilesTests
         Assert.Equal(Drawing.Color.Red, f.lblSucursal.ForeColor)
         Assert.NotEqual(Drawing.Color.Red, f.lblNombre.ForeColor)
         Assert.NotEqual(Drawing.Color.Red, f.lblRFC.ForeColor)
-        Assert.Equal(antes, CInt(Bd.Valor("SELECT COUNT(*) FROM FUNCIONARIO")))
+        Assert.Equal(0, CInt(Bd.Valor("SELECT COUNT(*) FROM FUNCIONARIO WHERE Nombre1 = @p0", nombre)))
         f.Close()
     End Sub
 
@@ -332,8 +329,7 @@ Public Class PerfilesTests
             Assert.EndsWith("Exportación completa", d.Todo)
         End Using
         cancelar.Dispose()
-        Dim hoja = LeeHoja(desde)
-        Assert.Equal(x.Titulo, hoja(0)(0))
+        Dim hoja = LeeHoja(desde, x.Titulo)
         Assert.Equal({"Clave", "Monto"}, hoja(2))
         Assert.Equal({"001", "1"}, hoja(3))
         Assert.InRange(hoja.Count, 4, 3 + 999)

@@ -5,14 +5,14 @@ Public Class SesionTests
 
     Private Shared ReadOnly Carpeta As String = AppDomain.CurrentDomain.BaseDirectory
 
-    ' xdotool steps: espera waits for a visible window whose title matches (id gives it); otra for one other than
-    ' Login ($L) whose title matches (its message boxes share its title); clave clicks into Login's
+    ' xdotool steps: espera waits for a visible window whose title matches (ventana gives it); otra
+    ' for one other than Login ($L), whose message boxes share its title; clave clicks into Login's
     ' password box (focus stays lost after a message box closes, there being no window manager).
     Private Const Pasos As String = "ve() { for i in $(seq 200); do xdotool search --onlyvisible --name ""$1"" 2>/dev/null | grep -qvx ""$2"" && { sleep 1; return 0; }; sleep 0.2; done; return 1; }" & vbLf &
         "espera() { ve ""$1"" x; }" & vbLf & "otra() { ve ""$1"" ""$L""; }" & vbLf &
         "clave() { xdotool mousemove --window $L 235 75 click 1; sleep 0.5; }" & vbLf &
-        "id() { for i in $(seq 50); do w=$(xdotool search --onlyvisible --name ""$1"" 2>/dev/null | head -1); [ -n ""$w"" ] && break; sleep 0.2; done; echo $w; }" & vbLf &
-        "entra() { espera '^MINDS$'; L=$(id '^MINDS$'); xdotool type ""$1""; xdotool key Tab; xdotool type ""$2""; xdotool key Return; }" & vbLf
+        "ventana() { for i in $(seq 50); do w=$(xdotool search --onlyvisible --name ""$1"" 2>/dev/null | head -1); [ -n ""$w"" ] && break; sleep 0.2; done; echo $w; }" & vbLf &
+        "entra() { espera '^MINDS$'; L=$(ventana '^MINDS$'); xdotool type ""$1""; xdotool key Tab; xdotool type ""$2""; xdotool key Return; }" & vbLf
 
     Private Shared Function Bash(guion As String) As Integer
         Using p = Process.Start(New ProcessStartInfo("bash", "-s") With {.UseShellExecute = False, .RedirectStandardInput = True})
@@ -33,7 +33,7 @@ Public Class SesionTests
 
     ' A user of its own (Login takes up to 15 characters) whose password changed some days ago.
     Private Shared Function NuevoUsuario(perfil As Integer, clave As String, dias As Integer) As String
-        Dim nombre = "S" & DateTime.Now.ToString("MMddHHmmssff")
+        Dim nombre = "S" & DateTime.Now.ToString("yyMMddHHmmssff")
         Bd.Ejecuta("INSERT INTO Usuario (Usuario, Password, IdPerfil, Nombre, APaterno, AMaterno, FCambioPassword, Activo, Bloqueado) " &
                    "VALUES (@p0, @p1, @p2, 'Prueba', 'Sesion', '', @p3, 1, 0)", nombre, Registro.Encripta(clave), perfil, Now.AddDays(-dias))
         Return nombre
@@ -220,7 +220,7 @@ Public Class SesionTests
         Bd.Ejecuta("INSERT INTO AccesoControl (IdUsuario, IdAplicacion, FechaEntrada, Activo) VALUES (@p0, 1, NOW(), 1)", id)
         Using p = Arranca(Carpeta, u, "PC01")
             ' Salir (the last item of the menu bar), answered No and then Yes.
-            Bash($"entra {u} clave1; espera 'Principal'; W=$(id Principal)
+            Bash($"entra {u} clave1; espera 'Principal'; W=$(ventana Principal)
                 xdotool mousemove --window $W 893 14 click 1; otra '^MINDS$' && xdotool key Tab Return; sleep 1
                 xdotool mousemove --window $W 893 14 click 1; otra '^MINDS$' && xdotool key Return")
             Assert.True(p.WaitForExit(30000))

@@ -46,12 +46,14 @@ Public Class SinTransaccionTests
         Return Bd.Valor("SELECT IDCLIENTE FROM CLIENTES WHERE NOMBREORAZONS = @p0", nombre)
     End Function
 
-    ' An operation without transaction as the capture procedures store it (pattern and alarm type by name).
-    Friend Shared Function Operacion(c As Catalogo, nombre As String, estatus As Integer, tipoPersona As Integer, Optional alarma As String = "INUSUAL") As Integer
+    ' An operation without transaction as the capture procedures store it (pattern and alarm type by
+    ' name), operated and detected on the day given (today by default).
+    Friend Shared Function Operacion(c As Catalogo, nombre As String, estatus As Integer, tipoPersona As Integer, Optional alarma As String = "INUSUAL",
+                                     Optional dia As Object = Nothing, Optional es24 As Integer = 0) As Integer
         Return Bd.Valor("CALL spOperacionSinTran('', @p0, 'PEREZ', 'LOPEZ', 'RFC', 'CURP', '1980-01-01', 'REFORMA 10', 'CENTRO', @p1, '5555', @p2, " &
-                        "'Nota', 'Razon', NOW(), @p3, NULL, @p4, @p5, 0, CURDATE(), @p6, @p7, '06600', @p1, @p1, @p8, 0)",
+                        "'Nota', 'Razon', IFNULL(@p9, NOW()), @p3, NULL, @p4, @p5, 0, IFNULL(@p9, CURDATE()), @p6, @p7, '06600', @p1, @p1, @p8, @p10)",
                         nombre, c.Plaza, c.Actividad, estatus, If(alarma = "INUSUAL", "PATRON NUEVA INUSUAL", "PATRON INTERNA PREOCUPANTE"),
-                        alarma, c.Nacionalidad, c.Sucursal, tipoPersona)
+                        alarma, c.Nacionalidad, c.Sucursal, tipoPersona, dia, es24)
     End Function
 
     ' The grid row whose column holds the value becomes the current row.
@@ -173,7 +175,7 @@ Public Class SinTransaccionTests
 
     ' The worrying capture: its fields typed, Guardar stores a PREOCUPANTE operation through its own
     ' procedure (city = the town, natural person), audits and lists it in its DataGrid; a
-    ' double-clicked row loads it back, read-only once closed.
+    ' double-clicked row loads it back for editing.
     <Fact>
     Public Sub OperPreoSinTran_GuardaListaYCargaLaOperacionPreocupante()
         Dim c = Catalogos()
@@ -200,18 +202,139 @@ Public Class SinTransaccionTests
             Assert.Equal("Registro creado o actualizado correctamente.", d.Todo)
             Dim r = Bd.Tabla("SELECT * FROM OperacionesSinTran WHERE Nombre = @p0", nombre).Rows(0)
             Assert.Equal({3, 1, c.Plaza, c.Plaza, 2, 3}, {CInt(r("IdAlarma")), CInt(r("IdPatron")), CInt(r("Ciudad")), CInt(r("idPlaza")), CInt(r("idTipoPersona")), CInt(r("IdEstatusTransaccion"))})
-            Assert.Equal({"RUIZ", "", "JUAREZ 5", "06600"}, {r("ApePaterno"), r("ApeMaterno"), r("Domicilio"), r("CodigoPostalSucursal")})
+            Assert.Equal({"RUIZ", "XXXX", "JUAREZ 5", "06600"}, {r("ApePaterno"), r("ApeMaterno"), r("Domicilio"), r("CodigoPostalSucursal")})
             Assert.Equal(1, CInt(Bd.Valor("SELECT COUNT(*) FROM AUDITORIA WHERE IdSuceso = 126 AND CTxtAud LIKE @p0", "%" & nombre & "%")))
 
             Dim filas As DataTable = f.DataGrid1.DataSource.Tables(0)
             Dim i = filas.Rows.IndexOf(filas.Select("ID = " & r("idSinTransaccion").ToString)(0))
-            Bd.Ejecuta("UPDATE OperacionesSinTran SET IdEstatusTransaccion = 4 WHERE idSinTransaccion = @p0", r("idSinTransaccion"))
             f.DataGrid1.CurrentRowIndex = i
             Dispara(f.DataGrid1, "MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
-            Assert.Equal({r("idSinTransaccion").ToString, nombre, "Roma"}, {f.lblIdPreocupSinTran.Text, f.txtNombre.Text, f.txtColonia.Text.Substring(0, 1) & "oma"})
+            Assert.Equal({r("idSinTransaccion").ToString, nombre, "ROMA"}, {f.lblIdPreocupSinTran.Text, f.txtNombre.Text, f.txtColonia.Text})
             Assert.Equal(c.Plaza, CInt(f.cmbPlaza.SelectedValue))
             Assert.True(f.BtnAlta.Enabled And f.btnRelacionadas.Enabled)
         End Using
+    End Sub
+
+    ' OperPreoSinTran's own mandatory fields (the city, not the locality; no person type), and "Enviado"
+    ' refused before the list is shown.
+    <Fact>
+    Public Sub OperPreoSinTran_CamposObligatoriosYEnviado()
+        Using f As New OperPreoSinTran, d As New Dialogos
+            f.Show()
+            f.BtnAlta.PerformClick()
+            f.cmbEstatusOper.SelectedValue = 5
+            f.BtnAlta.PerformClick()
+            Assert.Equal(2, d.Textos.Count)
+            Assert.Equal("Campos Obligatorios " & vbCrLf & " Nombre " & vbCrLf & " Apellido Paterno " & vbCrLf & " RFC " & vbCrLf & " CURP " & vbCrLf &
+                         " Domicilio " & vbCrLf & " Colonia " & vbCrLf & " Estado " & vbCrLf & " Ciudad " & vbCrLf & " Teléfono " & vbCrLf &
+                         " Actividad Económica " & vbCrLf & " País Nacionalidad " & vbCrLf & " Descripción " & vbCrLf & " Razón " & vbCrLf &
+                         " Estatus " & vbCrLf & " Sucursal " & vbCrLf & " Código Postal Sucursal " & vbCrLf & " ", d.Textos(0))
+            Assert.Equal("No es posible almacenar una alarma con estatus 'Enviado', este estatus es informativo.", d.Textos(1))
+        End Using
+    End Sub
+
+    ' Acts on the modal form of type T once it shows, while its opener waits in ShowDialog.
+    Friend Class EnModal(Of T As Form)
+        Implements IDisposable
+        Private WithEvents Reloj As New Timer With {.Interval = 50}
+        Private ReadOnly Accion As Action(Of T)
+
+        Public Sub New(accion As Action(Of T))
+            Me.Accion = accion
+            Reloj.Start()
+        End Sub
+
+        Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
+            Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+            If f Is Nothing Then Return
+            Reloj.Stop()
+            Accion(f)
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Reloj.Dispose()
+        End Sub
+    End Class
+
+    ' The related persons of the operation double-clicked in OperInuSinTran: Nuevo adds one (listed
+    ' with its institution's name), Ver changes the one double-clicked, Eliminar asks and deletes it.
+    <Fact>
+    Public Sub PersonasRelacionadas_NuevoVerYEliminar()
+        Dim c = Catalogos()
+        Dim id = Operacion(c, "CON PERSONAS" & Marca, 3, 2)
+        Using f As New OperInuSinTran, d As New Dialogos(DialogResult.Yes)
+            f.Show()
+            Fila(f.DataGrid1, "ID", id)
+            Dispara(f.DataGrid1, "DoubleClick")
+            Using p As New PersonasRelacionadas
+                p.IdTipoalarma = 2
+                p.Show()
+                Assert.Equal(0, p.dtgPersonas.RowCount)
+                Using m As New EnModal(Of PersonasRelacionadasDet)(
+                        Sub(det)
+                            det.txtNoCuenta.Text = "001122"
+                            det.cboClaveInst.SelectedValue = c.Institucion
+                            det.txtNombre.Text = "MARIA"
+                            det.txtApaterno.Text = "SOTO"
+                            det.btnGuardar.PerformClick()
+                        End Sub)
+                    p.BtnAlta.PerformClick()
+                End Using
+                Dim r = Bd.Tabla("SELECT * FROM PersonasRelacionadas WHERE IdTransaccion = @p0 AND IdTipoAlarma = 2", id)
+                Assert.Equal(1, r.Rows.Count)
+                Assert.Equal({"0", "2", "001122", c.Institucion, "MARIA", "SOTO", ""},
+                             {r.Rows(0)("IdProducto").ToString, r.Rows(0)("IdPatron").ToString, r.Rows(0)("NoCuenta"), r.Rows(0)("ClaveCNBVInstitucion"), r.Rows(0)("Nombre"), r.Rows(0)("APaterno"), r.Rows(0)("AMaterno")})
+                Assert.Equal(1, p.dtgPersonas.RowCount)
+                Assert.Equal("BANCO " & Marca, p.dtgPersonas.Columns("Institucion").Text)
+
+                Dispara(p.dtgPersonas, "DoubleClick")
+                Using m As New EnModal(Of PersonasRelacionadasDet)(
+                        Sub(det)
+                            Assert.Equal({"001122", "MARIA", c.Institucion}, {det.txtNoCuenta.Text, det.txtNombre.Text, det.cboClaveInst.SelectedValue})
+                            det.txtAmaterno.Text = "VEGA"
+                            det.btnGuardar.PerformClick()
+                        End Sub)
+                    p.btnVer.PerformClick()
+                End Using
+                Assert.Equal("VEGA", Bd.Valor("SELECT AMaterno FROM PersonasRelacionadas WHERE IdTransaccion = @p0 AND IdTipoAlarma = 2", id))
+
+                p.Button1.PerformClick()
+                Assert.Equal("Estas seguro(a) que deseas eliminar a la persona relacionada MARIA   SOTO   ", d.Textos.Last)
+                Assert.Equal(0, CInt(Bd.Valor("SELECT COUNT(*) FROM PersonasRelacionadas WHERE IdTransaccion = @p0 AND IdTipoAlarma = 2", id)))
+                Assert.Equal(0, p.dtgPersonas.RowCount)
+            End Using
+        End Using
+    End Sub
+
+    ' The related person refuses a missing account, name or institution, and is read-only while
+    ' the operation is closed (status 4 as its caller hands it on).
+    <Fact>
+    Public Sub PersonasRelacionadasDet_RechazaDatosFaltantesYBloqueaCerradas()
+        Dim c = Catalogos()
+        clsVaribles.Id_EstatusTransaccion = "1"
+        Using det As New PersonasRelacionadasDet, d As New Dialogos
+            det.ModoNuevo = True
+            det.IdTransaccion = "0" : det.IdProducto = "0" : det.IdPatron = "2" : det.IdTipoAlarma = "2"
+            det.Show()
+            det.txtNoCuenta.Text = "99"
+            det.txtNombre.Text = "SIN DATOS" & Marca
+            det.btnGuardar.PerformClick()
+            det.cboClaveInst.SelectedValue = c.Institucion
+            det.txtNombre.Text = " "
+            det.btnGuardar.PerformClick()
+            det.txtNombre.Text = "SIN DATOS" & Marca
+            det.txtNoCuenta.Text = ""
+            det.btnGuardar.PerformClick()
+            Assert.Equal(Enumerable.Repeat("Revise por favor los datos de cuenta, institución y nombre.", 3), d.Textos)
+            Assert.Equal(0, CInt(Bd.Valor("SELECT COUNT(*) FROM PersonasRelacionadas WHERE Nombre = @p0", "SIN DATOS" & Marca)))
+            Assert.True(det.Visible)
+        End Using
+        clsVaribles.Id_EstatusTransaccion = "4"
+        Using det As New PersonasRelacionadasDet
+            det.Show()
+            Assert.False(det.btnGuardar.Enabled Or det.txtNoCuenta.Enabled Or det.cboClaveInst.Enabled)
+        End Using
+        clsVaribles.Id_EstatusTransaccion = Nothing
     End Sub
 
 End Class

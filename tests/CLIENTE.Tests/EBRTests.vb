@@ -16,6 +16,7 @@ Public Class EBRTests
     End Sub
 
     Private Shared Function Abre(Of T As {Form, New})() As T
+        Bd.Conecta()
         Dim f As New T
         f.Show()
         Application.DoEvents()
@@ -336,39 +337,24 @@ Public Class EBRTests
         Using d As New Dialogos()
             Dim f = Abre(Of frmEBR)()
             Try
-                Clic(f.BtnConsul) : IO.File.AppendAllText("/tmp/e14/dbg.txt", "MSG " & d.Todo & vbLf)
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "4" & vbLf)
+                Clic(f.BtnConsul)
                 Dim niveles = Puntos(f.Chart5)
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "5" & vbLf)
                 Dim vistas As New List(Of Integer)
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "6" & vbLf)
                 For i = 1 To 3
-                    Try : Evento(f.Chart5, "OnClick") : Catch ex As Exception : IO.File.AppendAllText("/tmp/e14/dbg.txt", ex.ToString()) : Throw : End Try
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "8" & vbLf)
+                    Evento(f.Chart5, "OnClick")
                     vistas.Add(Puntos(f.Chart5).Sum())
                 Next
                 Assert.Equal({Numero(f.Label47.Text), Numero(f.Label48.Text), Numero(f.Label101.Text)}, vistas)
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "11" & vbLf)
                 Assert.Equal(niveles.Sum(), vistas.Sum())
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "12" & vbLf)
                 Assert.Equal("SIN DOMICILIO", f.Chart5.Series(0).Points(0).AxisLabel)
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "13" & vbLf)
                 Evento(f.Chart5, "OnClick")
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "14" & vbLf)
                 Assert.Equal(niveles, Puntos(f.Chart5))
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "15" & vbLf)
                 Dim porNivel = Puntos(f.Chart4)
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "16" & vbLf)
                 Evento(f.Label42, "OnClick")
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "17" & vbLf)
                 Dim servicios = Bd.Tabla("SELECT v.DESCRIPCION, COUNT(c.IDCLIENTE) FROM EBR_CAT_SERVICIO v LEFT JOIN CLIENTES c ON c.IDSERVICIOINV = v.ID AND c.ACTIVO = 1 GROUP BY v.ID, v.DESCRIPCION ORDER BY v.ID")
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "18" & vbLf)
                 Assert.Equal(servicios.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "=" & r(1)), f.Chart4.Series(0).Points.Select(Function(p) p.AxisLabel & "=" & p.YValues(0)))
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "19" & vbLf)
                 Evento(f.Label42, "OnClick")
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "20" & vbLf)
                 Assert.Equal(porNivel, Puntos(f.Chart4))
-                IO.File.AppendAllText("/tmp/e14/dbg.txt", "21" & vbLf)
             Finally
                 f.Dispose()
             End Try

@@ -296,7 +296,6 @@ Partial Class frmEBR
                 cmd.ExecuteNonQuery()
             End Using
             Historico()
-            TabControl1.SelectedTab = TabPage4
             MessageBox.Show("Operacion Satisfactoria ", "MINDS", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             MessageBox.Show(ex.Message)

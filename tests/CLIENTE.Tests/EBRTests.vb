@@ -39,8 +39,8 @@ Public Class EBRTests
         Return ch.Series(0).Points.Select(Function(p) CInt(p.YValues(0))).ToArray()
     End Function
 
-    Private Shared Function Numero(texto As String, Optional k As Integer = 0) As Integer
-        Return CInt(Regex.Matches(texto, "\d+")(k).Value)
+    Private Shared Function Numero(texto As String) As Integer
+        Return CInt(Regex.Match(texto, "\d+").Value)
     End Function
 
     ' frmCatEBR: double-click the row of the id, Editar, a value in the field, Guardar.
@@ -247,7 +247,6 @@ Public Class EBRTests
                              r.Rows(0).ItemArray.Select(Function(v) If(TypeOf v Is Decimal, Format(v, "0.00"), CStr(v))))
                 Dim total = CInt(Bd.Valor("SELECT COUNT(*) FROM EBR_EVALUACION"))
                 Assert.Equal({total, total, fila + 1}, {f.C1TrueDBGrid1.RowCount, f.Chart7.Series(0).Points.Count, Puntos(f.Chart7).Last()})
-                Assert.Same(f.TabPage4, f.TabControl1.SelectedTab)
                 Assert.Equal({"Operacion Satisfactoria "}, d.Textos)
             Finally
                 f?.Dispose()
@@ -273,7 +272,6 @@ Public Class EBRTests
                     f.TabControl1.SelectedTab = f.TabPage1
                     Clic(f.BtnConsul)
                     f.TabControl1.SelectedTab = f.TabPage3
-                    Application.DoEvents()
                     For c = 0 To 2
                         For Each x In cb
                             x.SelectedIndex = c
@@ -286,16 +284,15 @@ Public Class EBRTests
                     x.SelectedIndex = 0
                 Next
                 Dim ajuste = Function(marcado As Boolean, texto As String)
-                                 f.TabControl1.SelectedTab = f.TabPage3
                                  f.CheckBox1.Checked = marcado
                                  f.TextBox7.Text = texto
                                  Clic(f.Button3)
-                                 Return f.Label95.Text & " " & f.Label94.Text
+                                 Return String.Join(" ", f.Label95.Text, f.Label94.Text, f.Label93.Text)
                              End Function
-                Assert.Equal("1.00 Satisfactorio", ajuste(False, "0.6"))
-                Assert.Equal("1.60 Mejora Mínima Necesaria", ajuste(True, "0.6"))
-                Assert.Equal("1.50 Satisfactorio", ajuste(True, "0.5"))
-                Assert.Equal("Alto", f.Label93.Text)
+                ' Inherent Alto, every component Satisfactorio (1.00); a tie goes to the better rating.
+                Assert.Equal("1.00 Satisfactorio Medio", ajuste(False, "0.6"))
+                Assert.Equal("1.60 Mejora Mínima Necesaria Alto", ajuste(True, "0.6"))
+                Assert.Equal("1.50 Satisfactorio Medio", ajuste(True, "0.5"))
             Finally
                 f?.Dispose()
                 irs()
@@ -352,7 +349,7 @@ Public Class EBRTests
                 Dim porNivel = Puntos(f.Chart4)
                 Evento(f.Label42, "OnClick")
                 Dim servicios = Bd.Tabla("SELECT v.DESCRIPCION, COUNT(c.IDCLIENTE) FROM EBR_CAT_SERVICIO v LEFT JOIN CLIENTES c ON c.IDSERVICIOINV = v.ID AND c.ACTIVO = 1 GROUP BY v.ID, v.DESCRIPCION ORDER BY v.ID")
-                Assert.Equal(servicios.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "=" & r(1)), f.Chart4.Series(0).Points.Select(Function(p) p.AxisLabel & "=" & p.YValues(0)))
+                Assert.Equal(servicios.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)) & "=" & CStr(r(1))), f.Chart4.Series(0).Points.Select(Function(p) p.AxisLabel & "=" & p.YValues(0)))
                 Evento(f.Label42, "OnClick")
                 Assert.Equal(porNivel, Puntos(f.Chart4))
             Finally

@@ -7,11 +7,14 @@ Public Class SinTransaccionTests
     ' Catalog rows a capture needs: state 9, a town and a branch of it, a nationality, an activity,
     ' the person types the code names (1 moral, 2 natural, 7 trust) and an institution.
     Friend Class Catalogo
-        Public Estado As Integer = 9, Plaza As Integer, Sucursal As Integer, Nacionalidad As Integer
+        Public Plaza As Integer, Sucursal As Integer, Nacionalidad As Integer
         Public Actividad As String = "9999999", Institucion As String = "T" & Marca
     End Class
 
+    Private Shared Hechos As Catalogo
+
     Friend Shared Function Catalogos() As Catalogo
+        If Hechos IsNot Nothing Then Return Hechos
         Dim c As New Catalogo
         Bd.Ejecuta("INSERT IGNORE INTO Cat_Estado (IdEstado, Estado) VALUES (9, 'CIUDAD DE MEXICO')")
         Bd.Ejecuta("INSERT IGNORE INTO Cat_ActividadEconomica VALUES (@p0, 'PRUEBAS')", c.Actividad)
@@ -23,6 +26,7 @@ Public Class SinTransaccionTests
         Bd.Ejecuta("INSERT INTO CAT_NACIONALIDAD (DESCRIPCION) VALUES (@p0)", "NAC " & Marca)
         c.Nacionalidad = Bd.Valor("SELECT IDNACIONALIDAD FROM CAT_NACIONALIDAD WHERE DESCRIPCION = @p0", "NAC " & Marca)
         Bd.Ejecuta("INSERT IGNORE INTO cat_CASFIM_ext (Clave, RazonSocial) VALUES (@p0, @p1)", c.Institucion, "BANCO " & Marca)
+        Hechos = c
         Return c
     End Function
 

@@ -103,9 +103,11 @@ Public Class SinTransaccionTests
             Fila(f.DataGrid1, "ID", r("idSinTransaccion"))
 
             Dim desde = Now.AddSeconds(-1)
+            Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
             Using d As New Dialogos(DialogResult.Yes)
                 f.BtnImprimir.PerformClick()
             End Using
+            Threading.Thread.CurrentThread.CurrentCulture = cultura ' ExportDataset leaves es-MX on the thread
             Dim hoja = IO.Directory.GetFiles(IO.Path.GetTempPath(), "excel-*.tsv").Where(Function(x) IO.File.GetLastWriteTime(x) >= desde)
             Assert.Contains(hoja, Function(x) IO.File.ReadAllText(x).Contains(nombre))
         End Using

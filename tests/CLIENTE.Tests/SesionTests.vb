@@ -14,8 +14,23 @@ Public Class SesionTests
         "ventana() { for i in $(seq 50); do w=$(xdotool search --onlyvisible --name ""$1"" 2>/dev/null | head -1); [ -n ""$w"" ] && break; sleep 0.2; done; echo $w; }" & vbLf &
         "entra() { espera '^MINDS$'; L=$(ventana '^MINDS$'); xdotool type ""$1""; xdotool key Tab; xdotool type ""$2""; xdotool key Return; }" & vbLf
 
+    ' The processes get a display of their own, where no window left by the in-process tests takes
+    ' their clicks and keys.
+    Private Shared ReadOnly Pantalla As String = ":" & (500 + Process.GetCurrentProcess().Id Mod 400)
+    Shared Sub New()
+        IniciaPantalla()
+    End Sub
+
+    Private Shared Sub IniciaPantalla()
+        Dim x = Process.Start(New ProcessStartInfo("Xvfb", Pantalla & " -screen 0 1280x900x24 -nolisten tcp") With {.UseShellExecute = False})
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() x.Kill()
+        Threading.Thread.Sleep(1500)
+    End Sub
+
     Private Shared Function Bash(guion As String) As Integer
-        Using p = Process.Start(New ProcessStartInfo("bash", "-s") With {.UseShellExecute = False, .RedirectStandardInput = True})
+        Dim inicio As New ProcessStartInfo("bash", "-s") With {.UseShellExecute = False, .RedirectStandardInput = True}
+        inicio.EnvironmentVariables("DISPLAY") = Pantalla
+        Using p = Process.Start(inicio)
             p.StandardInput.Write(Pasos & guion)
             p.StandardInput.Close()
             p.WaitForExit(300000)
@@ -28,6 +43,7 @@ Public Class SesionTests
         Dim inicio As New ProcessStartInfo("mono", "CLIENTE.exe " & String.Join(" ", args.Select(Function(a) """" & a & """"))) With {
             .WorkingDirectory = carpetaExe, .UseShellExecute = False, .RedirectStandardOutput = True}
         inicio.EnvironmentVariables("MONO_IOMAP") = "all"
+        inicio.EnvironmentVariables("DISPLAY") = Pantalla
         Return Process.Start(inicio)
     End Function
 

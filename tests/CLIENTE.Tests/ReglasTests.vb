@@ -19,4 +19,17 @@ Public Class ReglasTests
         Assert.False(tecla("12", ChrW(8)))
     End Sub
 
+    ' clsComplejo.ObtenFecha: the date formats its callers pass (the audit, the SITI file names, the
+    ' procedures' date arguments), its own and those it hands to ClassMyUtils.
+    <Fact>
+    Public Sub ObtenFecha_DaLosFormatosQuePidenSusLlamadores()
+        Dim c As New ExecConexion.clsComplejo, f As New Date(2026, 3, 5)
+        Assert.Equal("20260305", c.ObtenFecha(f, "YYYYMMDD"))
+        Assert.Equal("20260305", c.ObtenFecha(f, "yyyymmdd"))
+        Assert.Equal("2603", c.ObtenFecha(f, "YYMM"))
+        Assert.Equal("05/03/2026", c.ObtenFecha(f, "dd/mm/yyyy"))
+        Assert.Equal("2026/03/05", c.ObtenFecha(f, "yyyy/mm/dd"))
+        Assert.Equal("05032026", c.ObtenFecha(f, "ddmmyyyy"))
+    End Sub
+
 End Class

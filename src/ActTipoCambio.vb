@@ -151,8 +151,8 @@ Public Class ActTipoCambio
             ' The value goes out with InvariantCulture so the decimal separator is always a dot
             ' whatever the regional settings; a typed 17,25 in a comma culture is sent as 17.25.
             Dim ldValor As Decimal = CDec(txtBX.Text)
-            ' In this format string "/" is replaced by the current culture's date separator.
-            lsQuery = "sp_CargarTipoDeCambio " & cmbMonedas.SelectedValue & ",'" & dtpfecha1.Value.Date.ToString("yyyy/MM/dd") & "'," & ldValor.ToString(System.Globalization.CultureInfo.InvariantCulture)
+            ' The date is formatted with InvariantCulture so "/" stays a slash.
+            lsQuery = "sp_CargarTipoDeCambio " & cmbMonedas.SelectedValue & ",'" & dtpfecha1.Value.Date.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'," & ldValor.ToString(System.Globalization.CultureInfo.InvariantCulture)
 
             lsCliente = New clsComplejo
             lsCliente.sbInserta(lsQuery)
@@ -180,8 +180,8 @@ Public Class ActTipoCambio
         clsfecha = New clsComplejo
 
         Try
-            If GridMaster.RowCount < 0 Then
-                MsgBox("No hay registros para Eliminar.", vbOKOnly + vbQuestion + "MINDS Cliente")
+            If GridMaster.RowCount <= 0 Then
+                MsgBox("No hay registros para Eliminar.", vbOKOnly + vbQuestion, "MINDS Cliente")
 
                 Exit Sub
             End If

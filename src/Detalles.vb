@@ -199,7 +199,7 @@ Public Class Detalles
 
             ' Both branches run the same UPDATE. The status text only decides the wording of the
             ' audit entry.
-            If cmbEstatus.Text = "Cerrado" Then
+            If Not String.Equals(cmbEstatus.Text, "Cerrado", StringComparison.OrdinalIgnoreCase) Then
                 Dim strQuery As String
                 strQuery = ""
                 ' Text values are quoted with single quotes doubled. Ids are concatenated as
@@ -214,7 +214,7 @@ Public Class Detalles
                 parm = "Reportado por:" & txtReportadoPor.Text & ", " & "Nombre:" & txtNombre.Text & ", " & "No. Referencia:" & txtNo_Referencia.Text & ", " & "Estatus:" & cmbEstatus.Text & ", IdProducto:" & clsVaribles.Id_Producto & ", Patron:" & clsVaribles.Id_Patron
                 clsAud.RT_Auditoria(clsVaribles.varUsuario, 112, 1, "Cambio de estatus de alarma: " & parm)
 
-            ElseIf cmbEstatus.Text <> "Cerrado" Then
+            ElseIf String.Equals(cmbEstatus.Text, "Cerrado", StringComparison.OrdinalIgnoreCase) Then
                 Dim strQuery As String = ""
 
                 strQuery = "UPDATE TransaccionReporte SET Nota = '" & txtDescripcion.Text.Replace("'", "''") & "', Razon = '" & txtRazon.Text.Replace("'", "''") & "', IDESTATUSALARMA = " & cmbEstatus.SelectedValue & ", b24H = " & Convert.ToByte(bol24h) & " WHERE IdTransaccion = " & clsVaribles.Id_Transaccion & " AND IdProducto = " & clsVaribles.Id_Producto & " AND IdPatron = " & clsVaribles.Id_Patron
@@ -387,6 +387,7 @@ Public Class Detalles
             frmListaEvidenciasAlarmas1.Id_Producto = clsVaribles.Id_Producto
             ' Modal with this form as owner, so the list closes before editing resumes here.
             frmListaEvidenciasAlarmas1.ShowDialog(Me)
+            frmListaEvidenciasAlarmas1.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -434,12 +435,12 @@ Public Class Detalles
             f.Refresh()
             ejecutoQuery()
 
-            ' The flag is reset only if no exception reaches this method. The catch is empty, so
-            ' after a failure gblA24Hrs stays 1.
+            ' The flag is reset here and again in the catch, which reports the error.
             VariablesGlobales.gblA24Hrs = 0
 
         Catch ex As Exception
-
+            VariablesGlobales.gblA24Hrs = 0
+            MessageBox.Show("Reportes; Alarma24h:" + ex.Message, "MINDS", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try
     End Function
 
@@ -448,5 +449,6 @@ Public Class Detalles
         Dim frm As New PersonasRelacionadas
         frm.IdTipoalarma = IdTipoAlarma
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 End Class

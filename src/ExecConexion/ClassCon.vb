@@ -16,6 +16,7 @@ Partial Public Class clsComplejo
             End If
         Catch ex As Exception
             MessageBox.Show("error en ClsComplejo; ConectaBD: " & ex.Message, "MINDS", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
 
         End Try
 

@@ -121,7 +121,7 @@ Public Class FrmEmailFTP
                     sql = "UPDATE tbl_CargaAut_CorreosDestinoNotificaciones SET VEmail ='" & Replace(correo, "'", "''") & "'"
                     ' The target row is found by the address captured at double-click, so the text
                     ' box can be changed freely before saving.
-                    sql = sql & " WHERE VEmail ='" & Replace(CorreoAnterior, "'", "''") & "'"
+                    sql = sql & " WHERE VEmail ='" & Replace(CorreoAnterior, "'", "''") & "' AND vGrupo='Listas Restringidas Condor'"
                 End If
 
                 idComplejo.sbGuardaModifica(sql)

@@ -123,6 +123,9 @@ Public Class FrmFuncionario
                         Exit Sub
                     End If
 
+                    If Not valiarCampos() Then
+                        Exit Sub
+                    End If
                     lsIns = "sp_CargarFuncionario " & txtClave.Text & "," & IIf(cboPaisNac.SelectedValue <> Nothing, cboPaisNac.SelectedValue, "NULL")
                     lsIns += "," & IIf(cboEstadoNac.SelectedValue <> Nothing, cboEstadoNac.SelectedValue, "NULL")
                     lsIns += "," & IIf(cboPais.SelectedValue <> Nothing, cboPais.SelectedValue, "NULL")
@@ -417,6 +420,7 @@ Public Class FrmFuncionario
             objEx.Titulo = "Funcionarios"
             objEx.ExportDataset(rsDatos)
         Catch ex As Exception
+            MessageBox.Show("Hubo un error al exportar los datos." & vbCrLf & ex.Message, "ZENLERIO", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End Try
     End Sub

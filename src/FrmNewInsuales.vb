@@ -239,7 +239,7 @@ Public Class FrmNewInsuales
         'Cliente
 
         If CMBCliente.SelectedIndex > -1 Then
-            lsSql = "sp_ConsultarCtaXProducto " & CMBCliente.SelectedValue & ",'" & CMBProducto.Text.Replace(" ", "") & "'"
+            lsSql = "sp_ConsultarCtaXProducto " & CMBCliente.SelectedValue & ",'" & CMBProducto.Text.Replace(" ", "").Replace("'", "''") & "'"
             moComplejo.sbLlenaCombo(lsSql, cmbCuenta)
             cmbCuenta.SelectedIndex = -1
             cmbCuenta.SelectedIndex = -1

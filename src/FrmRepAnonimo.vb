@@ -51,17 +51,19 @@ Public Class FrmRepAnonimo
                 Exit Sub
             Else
                 Me.FilaActual = Me.GRDMasterRep.Row
+                ' The bound list follows the grid's current sort, so the visual row maps to the right record.
+                Dim drFila As System.Data.DataRowView = CType(CType(Me.GRDMasterRep.BindingContext(Me.GRDMasterRep.DataSource, "Tabla"), CurrencyManager).List(FilaActual), System.Data.DataRowView)
 
                 ' Indexes follow the column order of the SELECT in LLenaGrid: 0 Id, 1 Reporte, 2
                 ' Datos, 4 Comentarios OC, 5 Estatus, 7 Fecha Ultima Modif. Reordering that query
                 ' breaks these reads.
-                Me.txtIdReporte.Text = Me.GRDMasterRep.DataSource.tables(0).Rows(FilaActual)(0)
+                Me.txtIdReporte.Text = drFila(0)
                 ' Appending "" turns a DBNull value into an empty string.
-                Me.txtReporte.Text = Me.GRDMasterRep.DataSource.tables(0).Rows(FilaActual)(1) & ""
-                Me.txtDatosPersona.Text = Me.GRDMasterRep.DataSource.tables(0).Rows(FilaActual)(2) & ""
-                Me.txtComentarios.Text = Me.GRDMasterRep.DataSource.tables(0).Rows(FilaActual)(4) & ""
-                Me.cmbEstatus.SelectedValue = Me.GRDMasterRep.DataSource.tables(0).Rows(FilaActual)(5)
-                Me.txtFechaUltMod.Text = Me.GRDMasterRep.DataSource.tables(0).Rows(FilaActual)(7) & ""
+                Me.txtReporte.Text = drFila(1) & ""
+                Me.txtDatosPersona.Text = drFila(2) & ""
+                Me.txtComentarios.Text = drFila(4) & ""
+                Me.cmbEstatus.SelectedValue = drFila(5)
+                Me.txtFechaUltMod.Text = drFila(7) & ""
 
                 ' These hidden copies must be taken after the fields above are filled. btnGuardar
                 ' uses them to detect "no changes", and GuardaAuditoria logs them as the previous

@@ -160,7 +160,7 @@ Public Class frmSectorEconomico
 
                     ' Doubling single quotes keeps the name inside the SQL literal, e.g. a'b
                     ' becomes 'a''b'.
-                    If (objCte.BuscaDatos("SELECT * FROM CAT_SECTORECONOMICO where SECTORECONOMICO = '" & txtNombre.Text.Replace("'", "''") & "'") = True) Then
+                    If (objCte.BuscaDatos("SELECT * FROM CAT_SECTORECONOMICO where SECTORECONOMICO = '" & strRazonSocial.Replace("'", "''") & "'") = True) Then
                         MessageBox.Show("Este nombre del sector económico ya existe en el catalogo ", "ZENLERIO", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         objCte.ds.Clear()
                         Exit Function

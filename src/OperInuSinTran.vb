@@ -310,6 +310,7 @@ Public Class OperInuSinTran
             qry += "'" + "" & cboNacionalidad.SelectedValue & "'" & ","
             qry += "'" + "" & cboSucursal.SelectedValue & "'" & ","
             qry += "'" + txtCPSucursal.Text.Replace("'", "''") + "',"    '"CP Sucursal
+            ObtenerCPSucursal()
             qry += "'" + plazaSucursalSeleccionada + "',"    'plaza de la sucursal
             qry += "'" + "" & cmbLocalidad.SelectedValue & "'" & ","
             qry += "'" + "" & cmbTipoPersona.SelectedValue & "'" & ","
@@ -533,8 +534,12 @@ Public Class OperInuSinTran
 
     Private Sub BtnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnImprimir.Click
         Dim clase As New clsComplejo
-        Dim ds As DataSet = DataGrid1.DataSource.Copy
         Try
+            If DataGrid1.DataSource Is Nothing Then
+                MessageBox.Show("Realiza una consulta ", "MINDS", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
+            Dim ds As DataSet = DataGrid1.DataSource.Copy
             If ds.Tables.Count = 0 Then
                 MessageBox.Show("Realiza una consulta ", "MINDS", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
@@ -765,7 +770,7 @@ Public Class OperInuSinTran
             clsVaribles.Id_Transaccion = DataGrid1.Columns("ID").Value
             clsVaribles.Id_Producto = DataGrid1.Columns("Id Producto").Value
             clsVaribles.Id_Patron = DataGrid1.Columns("Id Patrón").Value
-            clsVaribles.Id_EstatusTransaccion = "IDESTATUSTRANSACCION"
+            clsVaribles.Id_EstatusTransaccion = DataGrid1.Columns("ID ESTATUS TRANSACCIÓN").Value
             lblIdPreocupSinTran.Text = DataGrid1.Columns("ID").Value
             txtNombre.Text = DataGrid1.Columns("Nombre").Value
             txtApePaterno.Text = DataGrid1.Columns("Apellido Paterno").Value

@@ -73,6 +73,8 @@ Public Class OperPreoAdmin
                     DataGrid1.SetDataBinding(c1.ds, "tabla")
                     Me.lblTotalreg.Visible = True
                     Me.lblTotalreg.Text = "Total de Registros " & c1.ds.Tables(0).Rows.Count
+                Else
+                    Me.lblTotalreg.Text = "Total de Registros 0"
                 End If
 
                 For Each col As C1.Win.C1TrueDBGrid.C1DisplayColumn In DataGrid1.Splits(0).DisplayColumns
@@ -89,7 +91,7 @@ Public Class OperPreoAdmin
         Dim Tipo As Integer = 0
         Try
             If clsVaribles.lbDemo = True Then Exit Sub
-            If Me.DataGrid1.RowCount < 0 Then Exit Sub
+            If Me.DataGrid1.RowCount < 1 Then Exit Sub
 
             clsVaribles.idtransaccion = Me.DataGrid1.Columns("IDTRANSACCION").Value
             clsVaribles.idCuenta = Me.DataGrid1.Columns("IDCUENTA").Value
@@ -157,6 +159,8 @@ Public Class OperPreoAdmin
                 ctmp = ctmp & "nota = '" & Me.txtDescripcion.Text.Replace("'", "''") & "' where idTipoAlarma = " & idTipoAlarma & " and idtransaccion = " & Me.Label24.Text & " and IDPRODUCTO = " & Me.cboProducto.SelectedValue
 
                 c1.sbModifica2(ctmp)
+
+                myUtils.RT_Auditoria(clsVaribles.varUsuario, 114, 1, "Actualización: Transaccion = " & Me.Label24.Text & " Producto = " & Estatus & " Estatus = " & Me.ComboBox1.Text & " razon = " & Me.txtDescripcion.Text.Trim & "  Nota = " & Me.txtRazon.Text)
             Else
 
                 ctmp = "INSERT INTO TRANSACCIONREPORTE ("
@@ -277,6 +281,10 @@ Public Class OperPreoAdmin
         End If
         If Me.cboProducto.Text = "" Then
             MsgBox("Seleccione un producto")
+            Return False
+        End If
+        If Me.Label24.Text = "" Then
+            MsgBox("Primero debes seleccionar una transacción")
             Return False
         End If
         Return True

@@ -305,13 +305,12 @@ Public Class OperPreoSinTran
     Private Sub DataGrid1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGrid1.MouseDoubleClick
         Try
             Dim drCliente As DataRow
-            drCliente = DataGrid1.DataSource.Tables(0).Rows(DataGrid1.CurrentRowIndex)
+            drCliente = CType(DataGrid1.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Current, DataRowView).Row
 
             clsVaribles.Id_Transaccion = drCliente.Item("ID")
             clsVaribles.Id_Producto = drCliente.Item("IdProducto")
             clsVaribles.Id_Patron = drCliente.Item("IdPatron")
-            'No tiene un valor estatico
-            clsVaribles.Id_EstatusTransaccion = "IDESTATUSTRANSACCION"
+            clsVaribles.Id_EstatusTransaccion = drCliente.Item("IdEstatusTransaccion")
 
             lblIdPreocupSinTran.Text = drCliente.Item("ID")
             txtNombre.Text = drCliente.Item("Nombre")
@@ -328,6 +327,7 @@ Public Class OperPreoSinTran
             cmbPlaza.SelectedValue = drCliente.Item("Ciudad")
 
             cboSucursal.SelectedValue = drCliente.Item("idsucursal")
+            If cboSucursal.SelectedValue IsNot Nothing Then ObtenerCPSucursal()
             txtCPSucursal.Text = drCliente.Item("CodigoPostalSucursal")
             txtTelefono.Text = drCliente.Item("Telefono")
             cmbActEconom.SelectedValue = drCliente.Item("ACT. ECONOMICA")

@@ -106,6 +106,7 @@ Public Class Perfil
 
             Dim frmPermiso As New Permiso(idPerfil, NombrePerfil)
             frmPermiso.ShowDialog()
+            frmPermiso.Dispose()
             ' Reloads so changes made in the dialog appear; this runs even in demo mode, which
             ' only returns afterwards.
             LlenarGrid()
@@ -129,6 +130,7 @@ Public Class Perfil
         NombrePerfil = ""
         Dim frmPermiso As New Permiso(idPerfil, NombrePerfil)
         frmPermiso.ShowDialog()
+        frmPermiso.Dispose()
         LlenarGrid()
         If clsVaribles.lbDemo Then Exit Sub
 

@@ -22,6 +22,7 @@ Partial Public Class Permiso
             ' An empty or blank name stops the save before any database call.
             If Len(txtNombrePerfil.Text.Trim) = 0 Then
                 MessageBox.Show("El Nombre del Perfil no puede ser un valor nulo, Favor de validar", "Minds", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             cls = New ClsComplejo

@@ -133,11 +133,11 @@ Partial Public Class Permiso
     End Sub
 
     ''' <summary>
-    ''' Also raised by chkRevisionPerilCta, but the test reads only chkConfigCarga. Toggling
-    ''' chkRevisionPerilCta ticks chkserver only if chkConfigCarga is already ticked.
+    ''' Also raised by chkRevisionPerilCta. The test reads the box that raised the event, so
+    ''' ticking either one ticks chkserver.
     ''' </summary>
     Private Sub chkConfigCarga_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRevisionPerilCta.CheckedChanged, chkConfigCarga.CheckedChanged
-        If chkConfigCarga.Checked = True Then
+        If CType(sender, CheckBox).Checked = True Then
             chkserver.Checked = True
         End If
     End Sub
@@ -419,7 +419,7 @@ Partial Public Class Permiso
     End Sub
     ''' <summary>
     ''' Exports whatever spS_PerfilPermisos returns for this profile. The sheet title carries the
-    ''' profile name as typed in txtNombrePerfil. Any error here is caught with no message shown.
+    ''' profile name as typed in txtNombrePerfil. Any error here is caught and its message shown.
     ''' </summary>
     Private Sub Exportar()
         Try
@@ -431,6 +431,7 @@ Partial Public Class Permiso
             excel.Titulo = "Permisos: " & txtNombrePerfil.Text
             excel.ExportDataset(ds)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Exportar", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -477,7 +478,7 @@ Partial Public Class Permiso
             bandera = False
         End If
 
-        If chkPreoCnT.Checked Then
+        If chkPreoCnT.Checked OrElse chkPreoSnT.Checked Then
             bandera = True
         Else
             bandera = False

@@ -90,6 +90,7 @@ Public Class ReporteOperPreo
                 Detales.IdTipoAlarma = 3
 
                 Detales.ShowDialog(Me)
+                Detales.Dispose()
                 ' Cleared after the modal dialog closes so the next screen does not see this
                 ' transaction id.
                 lnidTranPreo = 0
@@ -301,6 +302,7 @@ Public Class ReporteOperPreo
             Dim prsR As New PersonasRelacionadas
             prsR.IdTipoalarma = 3
             prsR.ShowDialog()
+            prsR.Dispose()
         Else
             MessageBox.Show("Seleccione un registro.", "Minds", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If

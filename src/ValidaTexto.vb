@@ -74,7 +74,7 @@ Public Class ValidaTexto
                 ' kd counts the point and every character after it. Blocking at 8 allows six
                 ' decimals: with "1.234567", typing "8" is rejected.
                 If BanInted Then kd = kd + 1
-                If kd >= 8 Or kc >= 8 Then
+                If kd >= 8 Or kc >= 2 Then
                     e.Handled = True
                 End If
             Next k

@@ -37,6 +37,7 @@ Public Class aExcel
             excelbook = excelApp.Workbooks.Add(Microsoft.Office.Interop.Excel.XlWBATemplate.xlWBATWorksheet)
         Catch ex As Exception
             MessageBox.Show("aExcel; ExportDataset: " & ex.Message, "MINDS", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Function
         End Try
 
         ' The first table uses the workbook's first sheet, and each later one gets a new sheet
@@ -72,7 +73,7 @@ Public Class aExcel
         'OBTENER EL NOMBRE DE LAS COLUMNAS DEL DataTable
         Count = Tbl.Rows.Count
         Me.frmBarra.pbrAvance.Maximum = Count
-        ws.Name = "MINDS"
+        If ws.Index = 1 Then ws.Name = "MINDS"
         ws.Cells(j, 1) = Titulo
         rng = ws.Cells(j, 1)
         rng.Font.Bold = True
@@ -283,9 +284,9 @@ Public Class aExcel
         End Try
     End Function
     Public Sub ExcelExport(ByVal Ds As DataSet, ByVal lstitulo As String)
-
+        Dim cultureCurrent As CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         Try
-            Dim excelApp As New Microsoft.Office.Interop.Excel.Application
+            Dim excelApp As Microsoft.Office.Interop.Excel.Application
             Dim o As New clsComplejo
 
             o.ds = Ds
@@ -298,7 +299,6 @@ Public Class aExcel
             End If
             excelApp = New Microsoft.Office.Interop.Excel.Application
             excelApp.Visible = True
-            Dim cultureCurrent As CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
             ' The en-US culture governs the {0:G} and {0:d} strings written below.
             System.Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
             Dim excelWorkbook As Microsoft.Office.Interop.Excel.Workbook = excelApp.Workbooks.Add()
@@ -321,11 +321,11 @@ Public Class aExcel
 
 
             Dim ms As New MemoryStream()
-            With Drawing.Image.FromFile(LogoPatch)
-                .Save(ms, .RawFormat)
+            Using img As Drawing.Image = Drawing.Image.FromFile(LogoPatch)
+                img.Save(ms, img.RawFormat)
                 Dim imageAsBytes As Byte() = ms.GetBuffer()
 
-            End With
+            End Using
             ' Image.FromStream needs ms to stay open for as long as bm is used.
             Dim bm As Drawing.Bitmap = CType(Drawing.Image.FromStream(ms), Drawing.Bitmap)
 
@@ -385,11 +385,11 @@ Public Class aExcel
 
                         ExcelWorksheet.Cells(row, Microsoft.VisualBasic.Chr(ca)) = o.ds.Tables(0).Rows(j)(i)
                         xlsTitulo = ExcelWorksheet.get_Range(Microsoft.VisualBasic.Chr(ca) & row)
-                        ' IsNumeric also accepts numeric strings, so a code like "0012" ends up as
-                        ' the number 12. Format "0" shows whole numbers, so 12.5 displays as 13.
-                        If IsNumeric(o.ds.Tables(0).Rows(j)(i)) Then
+                        ' Numeric strings stay text, so a code like "0012" keeps its zeros. Whole
+                        ' numbers use format "0" and fractions keep the General format.
+                        If IsNumeric(o.ds.Tables(0).Rows(j)(i)) AndAlso Not TypeOf o.ds.Tables(0).Rows(j)(i) Is String Then
                             xlsTitulo.Value = String.Format("{0:G}", o.ds.Tables(0).Rows(j)(i))
-                            xlsTitulo.NumberFormat = "0"
+                            xlsTitulo.NumberFormat = If(Math.Floor(CDbl(o.ds.Tables(0).Rows(j)(i))) = CDbl(o.ds.Tables(0).Rows(j)(i)), "0", "General")
                         Else
                             If IsDate(o.ds.Tables(0).Rows(j)(i)) Then
                                 xlsTitulo.Value = String.Format("{0:d}", o.ds.Tables(0).Rows(j)(i))
@@ -423,14 +423,16 @@ Public Class aExcel
             rngTxTitulos.Font.Bold = True
             rngTxTitulos.Font.Italic = True
             ExcelWorksheet.Cells(row, 1) = "Total de Registros "
-            ' COUNT counts only numeric cells, so text in column A is not counted.
-            ExcelWorksheet.Cells(row, 3) = "=count(A6:a" & (row - 1).ToString & ")"
+            ' COUNTA counts every non-empty cell in column A, text included.
+            ExcelWorksheet.Cells(row, 3) = "=counta(A6:a" & (row - 1).ToString & ")"
             ExcelWorksheet = Nothing
             excelWorkbook = Nothing
 
         Catch ex As Exception
             MessageBox.Show("Problemas al exportar " & ex.Message, "Minds", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = cultureCurrent
         End Try
 
     End Sub
@@ -519,7 +521,7 @@ Public Class aExcel
         Dim colIdx As Integer = 0
         Dim renglon As Integer = 1
         Dim columna As Integer = 1
-        Dim excelApp As Excel.Application = New Excel.Application
+        Dim excelApp As Excel.Application = Nothing
         Try
             Do
                 reportTemp = generarNombreArchivo()
@@ -572,7 +574,7 @@ Public Class aExcel
         Dim j As Integer = 0
         Dim Total As Integer = 0
 
-        Dim excelApp As Excel.Application = New Excel.Application
+        Dim excelApp As Excel.Application = Nothing
         Try
             If Ds.Tables(0).Rows.Count > 0 Then
                 frmBarra.Text = "Exportando a Excel: " & 0 & " %"

@@ -144,7 +144,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         Public Function Add(Optional Before As Object = Nothing, Optional After As Object = Nothing) As Object
-            Dim ws As New Worksheet(_app) With {.Name = "Sheet" & (Items.Count + 1)}
+            Dim ws As New Worksheet(_app) With {.Name = "Sheet" & (Items.Count + 1), .Owner = Me}
             Items.Insert(If(After IsNot Nothing, Items.IndexOf(After) + 1, If(Before IsNot Nothing, Items.IndexOf(Before), 0)), ws)
             Return ws
         End Function
@@ -229,6 +229,14 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class Worksheet
         Inherits _Worksheet
+        Friend Owner As Sheets
+
+        ' Its position in the workbook, from 1.
+        Public ReadOnly Property Index As Integer
+            Get
+                Return Owner.Items.IndexOf(Me) + 1
+            End Get
+        End Property
 
         Friend Sub New(app As Application)
             MyBase.New(app)

@@ -136,7 +136,7 @@ Public Class frmActividadVulnerable
             If ValidarDatos() = True Then
                 ' Single quotes are doubled so a name containing an apostrophe stays inside the
                 ' SQL literal.
-                Dim strSqlB As String = "SELECT * FROM CAT_ACTIVIDADVULNERABLE WHERE actividad = '" & txtNombre.Text.Replace("'", "''") & "'"
+                Dim strSqlB As String = "SELECT * FROM CAT_ACTIVIDADVULNERABLE WHERE actividad = '" & txtNombre.Text.Trim.Replace("'", "''") & "'"
                 If opcion = False Then
                     ' In edit mode the row being edited is excluded, so saving it with its own
                     ' unchanged name is not rejected as a duplicate.

@@ -1023,7 +1023,7 @@ Partial Class frmCatEBR
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(167, 13)
         Me.Label18.TabIndex = 398
-        Me.Label18.Text = "% Operaciones con Riesgo Medio"
+        Me.Label18.Text = "% Operaciones con Riesgo Alto"
         '
         'TextBox15
         '

@@ -47,7 +47,7 @@ Public Class frmCatEBR
             For Each child As Control In MainParent.Controls
                 'Recursive calls
                 If child.HasChildren Then
-                    sizeColumns(child, edit)
+                    If Not sizeColumns(child, edit) Then Return False
                 End If
                 'Size columns for all C1TrueDBGrid Controls found
                 Select Case True
@@ -168,9 +168,10 @@ Public Class frmCatEBR
         opcion = False
         BtnOk.Enabled = True
         update = ""
-        sizeColumns(TabControl1.SelectedTab, True)
-        Dim Aud As New ClassMyUtils
-        Aud.RT_Auditoria(clsVaribles.varUsuario, 86, 1, "Edicion al Catalogo EBR: " + tabla + " Valores: " + update.Replace("'", ""))
+        If sizeColumns(TabControl1.SelectedTab, True) Then
+            Dim Aud As New ClassMyUtils
+            Aud.RT_Auditoria(clsVaribles.varUsuario, 86, 1, "Edicion al Catalogo EBR: " + tabla + " Valores: " + update.Replace("'", ""))
+        End If
         ClassCatalogos.CambiaColorbloque2(BtnEditar, BtnEditar, BtnOk, Button1)
     End Sub
 
@@ -188,7 +189,7 @@ Public Class frmCatEBR
             Dim sql As String
             Dim Val As Single
             If tabla.ToUpper = "EBR_CAT_IRSUBF" Then
-                sql = "Select SUM(WEIGHT) + " & IIf(TextBox1.Text = "", 0, Str(Conversion.Val(TextBox1.Text))) & "   from EBR_CAT_IRSUBF WHERE ID <> " & idName
+                sql = "Select COALESCE(SUM(WEIGHT), 0) + " & IIf(TextBox1.Text = "", 0, Str(Conversion.Val(TextBox1.Text))) & "   from EBR_CAT_IRSUBF WHERE ID <> " & idName
                 cn.fdtDataSetTabla(sql)
                 If cn.ds.Tables(0).Rows.Count > 0 Then
                     Val = cn.ds.Tables(0).Rows(0).Item(0).ToString

@@ -95,6 +95,7 @@ Public Class frmCiudadOperacion
     End Function
 
     Private Sub GridMaster_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         llenarDatos()
         ClassCatalogos.CambiaColorbloque2(btnAgregar, btnEditar, btnGuardar, btnCerrar)
     End Sub

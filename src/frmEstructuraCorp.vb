@@ -94,6 +94,7 @@ Public Class frmEstructuraCorp
             ' Column 0 is taken as the id and column 1 as the description, in the order the
             ' table's columns come back from select *.
             idName = GridMaster.Columns(0).Value
+            opcion = False
             txtNombre.Text = GridMaster.Columns(1).Value
             BtnEditar.Enabled = True
         Catch ex As Exception

@@ -98,6 +98,7 @@ Public Class frmFiguraLegal
         Try
             ' The grid columns are read by position as id, name and translation, so they depend on
             ' the column order of the CAT_TIPOFIGURALEGAL table.
+            opcion = False
             idName = GridMaster.Columns(0).Value
             txtNombre.Text = GridMaster.Columns(1).Value
             txtTraducion.Text = GridMaster.Columns(2).Value

@@ -107,6 +107,7 @@ Public Class frmFuenteIngreso
 
     Private Function llenarDatos() As Boolean
         Try
+            Limpiar()
             idName = GridMaster.Columns(0).Value
             txtNombre.Text = GridMaster.Columns(1).Value
             chkActivo.Checked = GridMaster.Columns(2).Value

@@ -151,9 +151,9 @@ Public Class frmGrupoRiesgo
                     Sql = "INSERT INTO GRUPOPARAMETRO (IDGRUPORIESGO,IDPARAMETRO,VALOR) "
                     ' Copies parameter values to the newest group. MAX(G.IDGRUPORIESGO) over the
                     ' cross join gives the highest group id, taken as the row just inserted, so
-                    ' this must run after the group INSERT. One row is added per distinct
-                    ' (IDPARAMETRO, VALOR) pair.
-                    Sql &= "SELECT MAX(G.IDGRUPORIESGO),A.IDPARAMETRO,A.VALOR FROM GRUPOSRIESGO  G,GRUPOPARAMETRO A GROUP BY IDPARAMETRO,VALOR"
+                    ' this must run after the group INSERT. One row is added per IDPARAMETRO,
+                    ' taking the lowest VALOR when existing groups differ.
+                    Sql &= "SELECT MAX(G.IDGRUPORIESGO),A.IDPARAMETRO,MIN(A.VALOR) FROM GRUPOSRIESGO  G,GRUPOPARAMETRO A GROUP BY A.IDPARAMETRO"
                     ObjComplejo.sbGuardaModifica(Sql)
                 End If
 

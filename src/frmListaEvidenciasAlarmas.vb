@@ -55,7 +55,7 @@ Public Class frmListaEvidenciasAlarmas
         If Not My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.Temp) Then
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.Temp)
         End If
-        Dim nombreArchivo As String = System.IO.Path.GetFileName(grdLista.Columns(1).Text)
+        Dim nombreArchivo As String = System.IO.Path.GetFileName(Nombredelarchivo)
         Dim rutaArchivo As String = System.IO.Path.GetFullPath(System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, nombreArchivo))
         If String.IsNullOrEmpty(nombreArchivo) OrElse _
             Not String.Equals(System.IO.Path.GetDirectoryName(rutaArchivo), System.IO.Path.GetFullPath(My.Computer.FileSystem.SpecialDirectories.Temp), StringComparison.OrdinalIgnoreCase) Then

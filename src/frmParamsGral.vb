@@ -103,7 +103,7 @@ Public Class frmParamsGral
             If ValidarDatos() Then
                 Dim sql As String
                 Dim name As String = txtNombre.Text.Trim.Replace("'", "''")
-                Dim  valor As String = txtValor.Text.Trim
+                Dim  valor As String = CDbl(txtValor.Text.Trim).ToString("R", System.Globalization.CultureInfo.InvariantCulture)
 
                 If opcion Then
                     sql = "INSERT INTO PARAMETROSGENERALES(DESCRIPCION,VALOR,ACTIVO) "

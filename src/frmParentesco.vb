@@ -92,6 +92,7 @@ Public Class frmParentesco
             txtNombre.Text = CStr(GridMaster.Columns(1).Value)
             chkActivo.Checked = CBool(GridMaster.Columns(2).Value)
             BtnEditar.Enabled = True
+            opcion = False
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

@@ -32,6 +32,7 @@ Public Class frmPropositoCuenta
             txtNombre.Text = ""
             chkActivo.Enabled = False
             chkActivo.Checked = False
+            txtRiesgo.Text = ""
             BtnOk.Enabled = False
             BtnEditar.Enabled = False
             opcion = False
@@ -97,6 +98,8 @@ Public Class frmPropositoCuenta
             txtNombre.Text = CStr(GridMaster.Columns(1).Value)
             chkActivo.Checked = CBool(GridMaster.Columns(2).Value)
             txtRiesgo.Text = CStr(GridMaster.Columns(3).Value)
+            opcion = False
+            BtnOk.Enabled = False
             BtnEditar.Enabled = True
             ClassCatalogos.CambiaColorbloque2(BtnEditar, BtnEditar, BtnOk, Button1)
         Catch ex As Exception

@@ -93,9 +93,12 @@ Public Class frmRazonesUSDMX
         Try
             ' Columns are read by position, so this relies on select * returning the id, the name
             ' and the active flag in that order.
-            idName = CInt(GridMaster.Columns(0).Value)
-            txtNombre.Text = CStr(GridMaster.Columns(1).Value)
-            chkActivo.Checked = CBool(GridMaster.Columns(2).Value)
+            Dim nuevoId As Integer = CInt(GridMaster.Columns(0).Value)
+            Dim nombre As String = CStr(GridMaster.Columns(1).Value)
+            Dim activo As Boolean = CBool(GridMaster.Columns(2).Value)
+            idName = nuevoId
+            txtNombre.Text = nombre
+            chkActivo.Checked = activo
             ' Edit is enabled only when all three conversions succeed, so idName always comes from
             ' a loaded row.
             BtnEditar.Enabled = True

@@ -101,6 +101,7 @@ Public Class frmTipoTransferencia
             idName = GridMaster.Columns(0).Value
             txtNombre.Text = GridMaster.Columns(1).Value
             BtnEditar.Enabled = True
+            opcion = False
            
         Catch ex As Exception
             MessageBox.Show(ex.Message)

@@ -247,11 +247,13 @@ Public Class frmVigenciaCon
             Dim Frm_Cierre As New CLIENTE.CierreGrupal
             Frm_Cierre.ListaTransacciones = sLis
             Frm_Cierre.arreglo = VectorT
+            clsVaribles.Id_Producto = ""
+            clsVaribles.Id_Patron = ""
             For III As Integer = 0 To C1TrueDBGrid1.RowCount - 1
                 'verificar cada valor de la pos III del campo "Marcar"
                 If C1TrueDBGrid1.Columns("Marcar").CellText(III) = "True" Then
-                    ' The shared values are appended to without being reset first, so anything
-                    ' they already held stays in front. Example: products 7 and 9 add "7 , 9 , ".
+                    ' The shared values are cleared before this loop and then appended to.
+                    ' Example: products 7 and 9 give "7 , 9 , ".
                     clsVaribles.Id_Producto = clsVaribles.Id_Producto + (C1TrueDBGrid1.Columns("IDPRODUCTO").CellValue(III) & " , ")
                     clsVaribles.Id_Patron = clsVaribles.Id_Patron + (C1TrueDBGrid1.Columns("IDPATRON").CellValue(III) & " , ")
                 End If

@@ -118,7 +118,7 @@ Partial Public Class mdiForm
     Private Sub UsuarioMenu_Click(sender As System.Object, e As System.EventArgs) Handles UsuarioMenu.Click
 
         ' No MdiParent is set, so Usuarios opens as its own top-level window outside the MDI area.
-        If estaAbieta("usuariom") = False Then
+        If estaAbieta("UsuarioM") = False Then
             Dim f As New UsuarioM
             f.Text = "Usuarios"
 
@@ -127,7 +127,7 @@ Partial Public Class mdiForm
 
         Else
 
-            Application.OpenForms.Item("usuariom").Activate()
+            Application.OpenForms.Item("UsuarioM").Activate()
 
         End If
 
@@ -146,14 +146,14 @@ Partial Public Class mdiForm
     End Sub
 
     Private Sub PerfilesMenu_Click(sender As System.Object, e As System.EventArgs) Handles PerfilesMenu.Click
-        If estaAbieta("perfil") = False Then
+        If estaAbieta("Perfil") = False Then
             Dim dpf As New Perfil
             dpf.MdiParent = Me
             dpf.Text = "Perfiles"
             dpf.Show()
             lnInusual = 0
         Else
-            Application.OpenForms.Item("perfil").Activate()
+            Application.OpenForms.Item("Perfil").Activate()
         End If
     End Sub
 
@@ -175,14 +175,14 @@ Partial Public Class mdiForm
     ''' already open.
     ''' </summary>
     Private Sub PersonasBoletinadasMenu_Click(sender As System.Object, e As System.EventArgs) Handles PersonasBoletinadasMenu.Click
-        If estaAbieta("frmlistasr") = False Then
+        If estaAbieta("FRMListasR") = False Then
             Dim boletina As New FRMListasR
             boletina.MdiParent = Me
             boletina.Text = "Busqueda en Listas Restringidas"
             boletina.Show()
 
         Else
-            Application.OpenForms.Item("frmlistasr").Activate()
+            Application.OpenForms.Item("FRMListasR").Activate()
         End If
     End Sub
 
@@ -191,7 +191,7 @@ Partial Public Class mdiForm
     ''' it is a separate window.
     ''' </summary>
     Private Sub ClientesBoletinadosMenu_Click(sender As System.Object, e As System.EventArgs) Handles ClientesBoletinadosMenu.Click
-        If estaAbieta("clientebol") = False Then
+        If estaAbieta("ClientesBol") = False Then
             Dim boletina As New ClientesBol
             boletina.MdiParent = Me
             boletina.Text = "Busqueda en Listas Restringidas Clientes"
@@ -211,19 +211,19 @@ Partial Public Class mdiForm
     ''' for the shared instance.
     ''' </summary>
     Private Sub PersonaslMenu_Click(sender As System.Object, e As System.EventArgs) Handles PersonaslMenu.Click
-        If estaAbieta("frmlistasr") = False Then
+        If estaAbieta("FRMListasR") = False Then
             Dim boletina As New FRMListasR
             boletina.Text = "Busqueda en Listas Restringidas"
             boletina.Show()
 
         Else
-            Application.OpenForms.Item("frmlistasr").Activate()
+            Application.OpenForms.Item("FRMListasR").Activate()
         End If
 
     End Sub
 
     Private Sub ClientesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ClientesToolStripMenuItem.Click
-        If estaAbieta("clientebol") = False Then
+        If estaAbieta("ClientesBol") = False Then
             Dim boletina As New ClientesBol
             boletina.Text = "Búsqueda en Listas Restringidas Clientes"
             boletina.Show()
@@ -234,7 +234,7 @@ Partial Public Class mdiForm
     End Sub
 
     Private Sub PaisesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PaisesToolStripMenuItem.Click
-        If estaAbieta("paisesbol") = False Then
+        If estaAbieta("PaisesBol") = False Then
             Dim paises As New PaisesBol
             paises.MdiParent = Me
             paises.Text = "Busqueda Paises Boletinados"
@@ -362,13 +362,13 @@ Partial Public Class mdiForm
 
     Private Sub TransaccionesMenuT_Click(sender As System.Object, e As System.EventArgs) Handles TransaccionesMenuT.Click
 
-        If estaAbieta("FrTransacciones") = False Then
+        If estaAbieta("FrTransaccionesXGpo") = False Then
             Dim Trans As New FrTransaccionesXGpo
             Trans.Text = "Reporte Transacciones"
             Trans.Show()
             lnInusual = 1
         Else
-            Application.OpenForms.Item("FrTransacciones").Activate()
+            Application.OpenForms.Item("FrTransaccionesXGpo").Activate()
         End If
 
     End Sub
@@ -896,13 +896,13 @@ Partial Public Class mdiForm
     End Sub
 
     Private Sub AcumuladoMensualToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AcumuladoMensualToolStripMenuItem.Click
-        If estaAbieta("frmMCapitales") = False Then
+        If estaAbieta("frmAcumuladoCliente") = False Then
             Dim boletina As New frmAcumuladoCliente
             boletina.MdiParent = Me
             boletina.Text = "Acumulado Mensual"
             boletina.Show()
         Else
-            Application.OpenForms.Item("frmMCapitales").Activate()
+            Application.OpenForms.Item("frmAcumuladoCliente").Activate()
         End If
     End Sub
 

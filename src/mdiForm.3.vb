@@ -266,7 +266,7 @@ Partial Public Class mdiForm
 
     Private Sub mnuInformes_Click(sender As System.Object, e As System.EventArgs) Handles mnuAsesorias.Click
 
-        If Me.estaAbieta("FrmInformes") Then
+        If Me.estaAbieta("FrmReporteAsesorias") Then
             Exit Sub
         End If
 

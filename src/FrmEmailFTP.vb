@@ -78,6 +78,7 @@ Public Class FrmEmailFTP
     End Function
 
     Private Sub GridMaster_DoubleClick(sender As Object, e As EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         llenarDatos()
         ClassCatalogos.CambiaColorbloque2(BtnAgregar, BtnEditar, BtnOk, Button1)
     End Sub

@@ -99,6 +99,7 @@ Public Class frmSectorEconomico
     End Function
 
     Private Sub GridMaster_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         llenarDatos()
         ClassCatalogos.CambiaColorbloque2(BtnEditar, BtnEditar, BtnOk, Button1)
     End Sub

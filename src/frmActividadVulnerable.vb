@@ -88,6 +88,7 @@ Public Class frmActividadVulnerable
     End Function
 
     Private Sub GridMaster_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         Call llenarDatos()
         ClassCatalogos.CambiaColorbloque2(BtnAgregar, BtnEditar, BtnOk, Button1)
     End Sub

@@ -92,6 +92,7 @@ Public Class frmConcepto
     End Function
 
     Private Sub GridMaster_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         llenarDatos()
         ClassCatalogos.CambiaColorbloque2(BtnAgregar, BtnEditar, BtnOk, Button1)
     End Sub

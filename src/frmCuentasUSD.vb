@@ -88,6 +88,7 @@ Public Class frmCuentasUSD
     End Function
 
     Private Sub GridMaster_DoubleClick(sender As Object, e As System.EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         Call llenarDatos()
         ClassCatalogos.CambiaColorbloque2(BtnAgregar, BtnEditar, BtnOk, Button1)
     End Sub

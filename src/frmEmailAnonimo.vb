@@ -85,6 +85,7 @@ Public Class frmEmailAnonimo
     End Function
 
     Private Sub GridMaster_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         llenarDatos()
         ClassCatalogos.CambiaColorbloque2(Me.BtnAgregar, Me.BtnEditar, Me.BtnOk, Button1)
     End Sub

@@ -141,6 +141,7 @@ Public Class frmEstatusCuenta
     'que manda llamar a la función de llenarDatos 
     '-----------------------------------------------------------------
     Private Sub GridMaster_DoubleClick(sender As System.Object, e As System.EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         Call llenarDatos()
         Call ClassCatalogos.CambiaColorbloque2(btnAgregar, btnEditar, btnGuardar, btnCerrar)
     End Sub

@@ -89,6 +89,7 @@ Public Class frmGrupoRiesgo
 
     Private Sub GridMaster_DoubleClick(sender As Object, e As System.EventArgs) Handles GridMaster.DoubleClick
 
+        opcion = False
         llenarDatos()
         Call ClassCatalogos.CambiaColorbloque2(BtnAgregar, BtnEditar, BtnOk, Button1)
     End Sub

@@ -88,6 +88,7 @@ Public Class frmIdentificacion
     End Function
 
     Private Sub GridMaster_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         llenarDatos()
     End Sub
     Private Function llenarDatos() As Boolean

@@ -92,6 +92,7 @@ Public Class frmInstrumento
     End Function
 
     Private Sub GridMaster_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         Call llenarDatos()
     End Sub
 

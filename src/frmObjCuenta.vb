@@ -90,6 +90,7 @@ Public Class frmObjCuenta
     End Function
     Private Sub GridMaster_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridMaster.DoubleClick
         ' The double-clicked row is shown read-only. The fields only become editable after Editar.
+        opcion = False
         llenarDatos()
         ClassCatalogos.CambiaColorbloque2(btnAgregar, btnEditar, btnGuardar, btnCerrar)
 

@@ -72,6 +72,7 @@ Public Class frmParamsGral
     End Function
 
     Private Sub GridMaster_DoubleClick(sender As Object, e As EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         llenarDatos()
     End Sub
     Private Function llenarDatos() As Boolean

@@ -88,6 +88,7 @@ Public Class frmPerfilCta
     End Function
 
     Private Sub GridMaster_DoubleClick(sender As Object, e As System.EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         Call llenarDatos()
         Call ClassCatalogos.CambiaColorbloque2(btnAgregar, btnEditar, btnGuardar, btnCerrar)
 

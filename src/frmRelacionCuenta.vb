@@ -78,6 +78,7 @@ Public Class frmRelacionCuenta
         Return resultado
     End Function
     Private Sub GridMaster_DoubleClick(sender As Object, e As EventArgs) Handles GridMaster.DoubleClick
+        opcion = False
         Me.llenarDatos()
         ClassCatalogos.CambiaColorbloque2(BtnAgregar, BtnEditar, BtnOk, Button1)
     End Sub

@@ -94,6 +94,7 @@ Public Class frmTipoCuenta
 
     Private Sub GridMaster_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridMaster.DoubleClick
 
+        opcion = False
         Call llenarDatos()
         Call ClassCatalogos.CambiaColorbloque2(BtnAgregar, BtnEditar, BtnOk, Button1)
 

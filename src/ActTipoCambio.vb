@@ -196,7 +196,7 @@ Public Class ActTipoCambio
 
             Dim fecha As Date = GridMaster.Columns("FECHA CAMBIO").Value
 
-            lsQuery = "sp_EliminarTipoDeCambio " & idMoneda & " ,'" & fecha.ToString("yyyy/MM/dd") & "'"
+            lsQuery = "sp_EliminarTipoDeCambio " & idMoneda & " ,'" & fecha.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
 
             lsCliente = New clsComplejo
             lsCliente.sbInserta(lsQuery)

@@ -94,7 +94,7 @@ Public Class ClassSITI
             ' not a literal slash. Under a culture whose separator is "-" or ".", the procedure
             ' receives that character instead. The call in ReporteInusuales uses "yyyyMMdd", which
             ' has no separator and does not depend on culture.
-            strSql = "sp_ReportesCNBV_Relevantes '" & fInicio.ToString("yyyy/MM/dd") & "','" & fFinal.ToString("yyyy/MM/dd") & "'"
+            strSql = "sp_ReportesCNBV_Relevantes '" & fInicio.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "','" & fFinal.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
 
             objOrigenInt = New clsComplejo
             Cursor.Current = Cursors.WaitCursor
@@ -800,7 +800,7 @@ Public Class ClassSITI
                     rsProducto = objP24.ds.Tables(0).Rows(i)
                     ' The "/" in this format follows the culture's date separator, as in
                     ' ReporteRelevantes.
-                    strSQL = "sp_ReportesCNBV_PREOCUPANTES '" & fInicio.ToString("yyyy/MM/dd") & "','" & fFinal.ToString("yyyy/MM/dd") & "'"
+                    strSQL = "sp_ReportesCNBV_PREOCUPANTES '" & fInicio.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "','" & fFinal.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
 
                     objI24 = New clsComplejo
                     objI24.fdtDataSet(strSQL)

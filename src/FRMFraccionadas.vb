@@ -120,8 +120,8 @@ Public Class FRMFraccionadas
             lstOperands.Add(IIf(cboEstatus.SelectedValue <> Nothing, cboEstatus.SelectedValue, "NULL"))
             ' In a custom .NET format, "/" is replaced by the current culture's date separator, so
             ' the text sent depends on the machine's regional settings.
-            lstOperands.Add("'" & dtpFechaInicial.Value.ToString("yyyy/MM/dd") & "'")
-            lstOperands.Add("'" & dtpFechaFinal.Value.ToString("yyyy/MM/dd") & "'")
+            lstOperands.Add("'" & dtpFechaInicial.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'")
+            lstOperands.Add("'" & dtpFechaFinal.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'")
 
             ' The procedure is chosen by the product's display text, while llenarDetalle chooses
             ' by SelectedValue. Both mappings must stay in step. Any other product text exits here

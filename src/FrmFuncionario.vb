@@ -93,7 +93,7 @@ Public Class FrmFuncionario
                     lsIns += ",'" & SqlTexto(txtNombre.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtApePaterno.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtApeMaterno.Text) & "'"
-                    lsIns += "," & IIf(dtpFechaNac.Checked, "'" & dtpFechaNac.Value.ToString("yyyy/MM/dd") & "'", "NULL")
+                    lsIns += "," & IIf(dtpFechaNac.Checked, "'" & dtpFechaNac.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'", "NULL")
                     lsIns += ",'" & SqlTexto(Me.txtRFC.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtCurp.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtCalle.Text) & "'"
@@ -106,7 +106,7 @@ Public Class FrmFuncionario
                     lsIns += ",'" & SqlTexto(Me.txtArea.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtDepartamento.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtPuesto.Text) & "'"
-                    lsIns += ",'" & Now.Date.ToString("yyyy/MM/dd") & "'"
+                    lsIns += ",'" & Now.Date.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     lsIns += ",NULL"
                     lsIns += "," & chkActivo.CheckState
                     lsError = objComp.fnInserta(lsIns)
@@ -139,7 +139,7 @@ Public Class FrmFuncionario
                     lsIns += ",'" & SqlTexto(txtNombre.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtApePaterno.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtApeMaterno.Text) & "'"
-                    lsIns += "," & IIf(dtpFechaNac.Checked, "'" & dtpFechaNac.Value.ToString("yyyy/MM/dd") & "'", "NULL")
+                    lsIns += "," & IIf(dtpFechaNac.Checked, "'" & dtpFechaNac.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'", "NULL")
                     lsIns += ",'" & SqlTexto(Me.txtRFC.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtCurp.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtCalle.Text) & "'"
@@ -152,7 +152,7 @@ Public Class FrmFuncionario
                     lsIns += ",'" & SqlTexto(Me.txtArea.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtDepartamento.Text) & "'"
                     lsIns += ",'" & SqlTexto(Me.txtPuesto.Text) & "'"
-                    lsIns += ",'" & Now.Date.ToString("yyyy/MM/dd") & "'"
+                    lsIns += ",'" & Now.Date.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     lsIns += ",NULL"
                     lsIns += "," & chkActivo.CheckState
                     objComp = New clsComplejo

@@ -153,8 +153,8 @@ Public Class FrmNewInsuales
 
             lsql = lsql & IIf(CMBCliente.SelectedValue <> vbNullString, CMBCliente.SelectedValue, "NULL")
             lsql = lsql & "," & IIf(cmbCuenta.SelectedValue <> vbNullString, cmbCuenta.SelectedValue, "NULL")
-            lsql = lsql & ",'" & DTMFecha1.Value.ToString("yyyy/MM/dd") & "'"
-            lsql = lsql & ",'" & DTMFecha2.Value.ToString("yyyy/MM/dd") & "'"
+            lsql = lsql & ",'" & DTMFecha1.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
+            lsql = lsql & ",'" & DTMFecha2.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
 
             moComplejo = New clsComplejo
             moComplejo.fdtDataSetTabla(lsql)

@@ -50,19 +50,19 @@ Public Class OperPreoAdmin
             If strProducto <> "" And clsVaribles.idproducto <> 5 Then
                 Select Case Me.cboProducto.Text
                     Case "CREDITO"
-                        ConsultaTransaccion = " sp_ReportPreocupanteCredito " & IIf(Me.cboFuncionario.SelectedValue <> Nothing, Me.cboFuncionario.SelectedValue, "NULL") & "," & IIf(Me.cboProducto.SelectedValue <> Nothing, Me.cboProducto.SelectedValue, "NULL") & ",'" & Me.dtpFechaInicial.Value.ToString("yyyy/MM/dd") & "','" & Me.dtpFechaFinal.Value.ToString("yyyy/MM/dd") & "',NULL"
+                        ConsultaTransaccion = " sp_ReportPreocupanteCredito " & IIf(Me.cboFuncionario.SelectedValue <> Nothing, Me.cboFuncionario.SelectedValue, "NULL") & "," & IIf(Me.cboProducto.SelectedValue <> Nothing, Me.cboProducto.SelectedValue, "NULL") & ",'" & Me.dtpFechaInicial.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "','" & Me.dtpFechaFinal.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "',NULL"
                         Exit Select
                     Case "BANCA INTERNACIONAL"
-                        ConsultaTransaccion = "sp_ReportPreocupanteBI " & IIf(Me.cboFuncionario.SelectedValue <> Nothing, Me.cboFuncionario.SelectedValue, "NULL") & "," & IIf(Me.cboProducto.SelectedValue <> Nothing, Me.cboProducto.SelectedValue, "NULL") & ",'" & Me.dtpFechaInicial.Value.ToString("yyyy/MM/dd") & "','" & Me.dtpFechaFinal.Value.ToString("yyyy/MM/dd") & "',NULL"
+                        ConsultaTransaccion = "sp_ReportPreocupanteBI " & IIf(Me.cboFuncionario.SelectedValue <> Nothing, Me.cboFuncionario.SelectedValue, "NULL") & "," & IIf(Me.cboProducto.SelectedValue <> Nothing, Me.cboProducto.SelectedValue, "NULL") & ",'" & Me.dtpFechaInicial.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "','" & Me.dtpFechaFinal.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "',NULL"
                         Exit Select
                     Case "MERCADO DE CAPITALES"
-                        ConsultaTransaccion = "sp_ReportPreocupanteMCapitales " & IIf(Me.cboFuncionario.SelectedValue <> Nothing, Me.cboFuncionario.SelectedValue, "NULL") & "," & IIf(Me.cboProducto.SelectedValue <> Nothing, Me.cboProducto.SelectedValue, "NULL") & ",'" & Me.dtpFechaInicial.Value.ToString("yyyy/MM/dd") & "','" & Me.dtpFechaFinal.Value.ToString("yyyy/MM/dd") & "',NULL"
+                        ConsultaTransaccion = "sp_ReportPreocupanteMCapitales " & IIf(Me.cboFuncionario.SelectedValue <> Nothing, Me.cboFuncionario.SelectedValue, "NULL") & "," & IIf(Me.cboProducto.SelectedValue <> Nothing, Me.cboProducto.SelectedValue, "NULL") & ",'" & Me.dtpFechaInicial.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "','" & Me.dtpFechaFinal.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "',NULL"
                         Exit Select
                     Case "BANCA TRADICIONAL"
-                        ConsultaTransaccion = "sp_ReportPreocupanteBT " & IIf(Me.cboFuncionario.SelectedValue <> Nothing, Me.cboFuncionario.SelectedValue, "NULL") & "," & IIf(Me.cboProducto.SelectedValue <> Nothing, Me.cboProducto.SelectedValue, "NULL") & ",'" & Me.dtpFechaInicial.Value.ToString("yyyy/MM/dd") & "','" & Me.dtpFechaFinal.Value.ToString("yyyy/MM/dd") & "',NULL"
+                        ConsultaTransaccion = "sp_ReportPreocupanteBT " & IIf(Me.cboFuncionario.SelectedValue <> Nothing, Me.cboFuncionario.SelectedValue, "NULL") & "," & IIf(Me.cboProducto.SelectedValue <> Nothing, Me.cboProducto.SelectedValue, "NULL") & ",'" & Me.dtpFechaInicial.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "','" & Me.dtpFechaFinal.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "',NULL"
                         Exit Select
                     Case "DIVISAS"
-                        ConsultaTransaccion = "sp_ReportPreocupanteDivisas " & IIf(Me.cboFuncionario.SelectedValue <> Nothing, Me.cboFuncionario.SelectedValue, "NULL") & "," & IIf(Me.cboProducto.SelectedValue <> Nothing, Me.cboProducto.SelectedValue, "NULL") & ",'" & Me.dtpFechaInicial.Value.ToString("yyyy/MM/dd") & "','" & Me.dtpFechaFinal.Value.ToString("yyyy/MM/dd") & "',NULL"
+                        ConsultaTransaccion = "sp_ReportPreocupanteDivisas " & IIf(Me.cboFuncionario.SelectedValue <> Nothing, Me.cboFuncionario.SelectedValue, "NULL") & "," & IIf(Me.cboProducto.SelectedValue <> Nothing, Me.cboProducto.SelectedValue, "NULL") & ",'" & Me.dtpFechaInicial.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "','" & Me.dtpFechaFinal.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "',NULL"
 
                     Case Else : Exit Sub
                 End Select

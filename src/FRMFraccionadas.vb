@@ -479,6 +479,7 @@ Public Class FRMFraccionadas
             det.Text = "Detalle Operación"
             det.chk24H.Visible = False
             det.ShowDialog()
+            det.Dispose()
             ' sbBuscar rethrows its errors, and this handler's catch reports them.
             sbBuscar()
 

@@ -698,6 +698,7 @@ Public Class OperInuSinTran
         Dim per As New PersonasRelacionadas
         per.IdTipoalarma = 2
         per.ShowDialog()
+        per.Dispose()
 
     End Sub
 

@@ -660,5 +660,6 @@ Public Class OperPreoSinTran
         Dim frm As New PersonasRelacionadas()
         frm.IdTipoalarma = 3 '3 = operaciones preocupantes sin transaccion
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 End Class

@@ -121,6 +121,7 @@ Public Class Perfil
         NombrePerfil = lblNombrePerfil.Text
         Dim frmPermiso As New Permiso()
         frmPermiso.ShowDialog()
+        frmPermiso.Dispose()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNuevo.Click
 

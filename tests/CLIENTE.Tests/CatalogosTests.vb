@@ -65,6 +65,12 @@ Public Class CatalogosTests
             End Using
             Assert.Equal(0, Cuenta("select count(*) from CAT_CONCEPTO where DESCRIPCION = @p0", n))
             Assert.Equal(1, Cuenta("select count(*) from CAT_CONCEPTO where DESCRIPCION = @p0", n & "E"))
+            ' Agregar, then a double-clicked row: Guardar saves over that row and adds none.
+            Using d As New Dialogos()
+                Clic(f, "BtnAgregar") : DobleClic(f, "GridMaster", 1, n & "E")
+                Ctl(f, "txtNombre").Text = n & "F" : Clic(f, "BtnOk")
+            End Using
+            Assert.Equal({0, 1}, {Cuenta("select count(*) from CAT_CONCEPTO where DESCRIPCION = @p0", n & "E"), Cuenta("select count(*) from CAT_CONCEPTO where DESCRIPCION like @p0", n & "%")})
         Finally
             Cierra(f)
             Bd.Ejecuta("delete from CAT_CONCEPTO where DESCRIPCION like @p0", n & "%")
@@ -289,6 +295,7 @@ Public Class CatalogosTests
     Public Sub RepAnonimo_CuatroNegativasYGuarda()
         Dim n = Nuevo()
         Bd.Ejecuta("insert into ReporteAnonimo (Reporte, DatosPersona, Fecha, IdEstatus) values (@p0, 'datos', now(), 1)", n)
+        Bd.Ejecuta("insert into ReporteAnonimo (Reporte, DatosPersona, Fecha, IdEstatus) values (@p0, 'datos', now(), 1)", n & "B")
         Dim f = Abre(GetType(FrmRepAnonimo), True)
         Dim abiertas As New List(Of String)
         Dim reloj As New Timer With {.Interval = 50}
@@ -300,7 +307,11 @@ Public Class CatalogosTests
         Try
             Using d As New Dialogos()
                 Clic(f, "btnGuardar")
+                ' Sorted as a click on the Id header sorts it: the double-clicked row is the one loaded.
+                Dim v As DataView = CType(f.BindingContext(Ctl(f, "GRDMasterRep").DataSource, "Tabla"), CurrencyManager).List
+                v.Sort = v.Table.Columns(0).ColumnName & " DESC"
                 DobleClic(f, "GRDMasterRep", 1, n)
+                Assert.Equal(n, Ctl(f, "txtReporte").Text)
                 Clic(f, "btnGuardar")
                 Ctl(f, "txtComentarios").Text = "Revisado" : Ctl(f, "cmbEstatus").SelectedValue = 0 : Clic(f, "btnGuardar")
                 Ctl(f, "cmbEstatus").SelectedValue = 2 : Clic(f, "btnGuardar")
@@ -318,7 +329,7 @@ Public Class CatalogosTests
         Finally
             reloj.Dispose()
             Cierra(f)
-            Bd.Ejecuta("delete from ReporteAnonimo where Reporte = @p0", n)
+            Bd.Ejecuta("delete from ReporteAnonimo where Reporte like @p0", n & "%")
         End Try
     End Sub
 

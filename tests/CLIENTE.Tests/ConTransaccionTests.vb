@@ -120,6 +120,9 @@ Public Class ConTransaccionTests
             Assert.Equal("Total de Registros 1", f.lblTotalreg.Text)
             f.BtnAlta.PerformClick()
             Assert.Contains("Ingrese una descripción", d.Todo)
+            f.txtDescripcion.Text = "sin operación" : f.txtRazon.Text = "motivo"
+            f.BtnAlta.PerformClick()
+            Assert.Contains("Primero debes seleccionar una transacción", d.Todo)
             Pantalla.Doble(f.DataGrid1)
             Assert.Equal(CStr(id), f.Label24.Text)
             Assert.Equal(ref, f.lblNumCuenta.Text)

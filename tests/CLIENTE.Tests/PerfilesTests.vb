@@ -279,6 +279,12 @@ Public Class PerfilesTests
             Assert.Equal("OFICIAL DE CUMPLIMIENTO", Bd.Valor("SELECT Puesto FROM FUNCIONARIO WHERE IdFuncionario = @p0", alta("IdFuncionario")))
             Assert.Equal(1, Auditorias(96, "%IdFuncionario: " & CStr(alta("IdFuncionario")) & ",%"))
             Assert.Equal("OFICIAL DE CUMPLIMIENTO", f.GridMaster.Columns("Puesto").CellText(Fila(f.GridMaster, "NoEmpleado", empleado)))
+            ' An edit runs the mandatory-field check as an addition does: an emptied name is not saved.
+            ClicFila(f.GridMaster, Fila(f.GridMaster, "NoEmpleado", empleado), True)
+            f.BtnEditar.PerformClick()
+            f.txtNombre.Text = ""
+            f.BtnOk.PerformClick()
+            Assert.Equal(nombre, Bd.Valor("SELECT Nombre1 FROM FUNCIONARIO WHERE IdFuncionario = @p0", alta("IdFuncionario")))
 
             Dim desde = Now
             f.btnExportar.PerformClick()

@@ -16,6 +16,7 @@ Public Class ReglasTests
         Assert.True(tecla("1.234567", "8"c))
         Assert.True(tecla("12", "a"c))
         Assert.True(tecla("", "."c))
+        Assert.True(tecla("1.5", "."c))
         Assert.False(tecla("12", ChrW(8)))
     End Sub
 

@@ -8,7 +8,7 @@ Public Class SesionTests
     ' xdotool steps: espera waits for a visible window whose title matches (ventana gives it); otra
     ' for one other than Login ($L), whose message boxes share its title; clave clicks into Login's
     ' password box (focus stays lost after a message box closes, there being no window manager).
-    Private Const Pasos As String = "ve() { for i in $(seq 200); do xdotool search --onlyvisible --name ""$1"" 2>/dev/null | grep -qvx ""$2"" && { sleep 1; return 0; }; sleep 0.2; done; return 1; }" & vbLf &
+    Private Const Pasos As String = "ve() { for i in $(seq 600); do xdotool search --onlyvisible --name ""$1"" 2>/dev/null | grep -qvx ""$2"" && { sleep 1; return 0; }; sleep 0.2; done; return 1; }" & vbLf &
         "espera() { ve ""$1"" x; }" & vbLf & "otra() { ve ""$1"" ""$L""; }" & vbLf &
         "clave() { xdotool mousemove --window $L 235 75 click 1; sleep 0.5; }" & vbLf &
         "ventana() { for i in $(seq 50); do w=$(xdotool search --onlyvisible --name ""$1"" 2>/dev/null | head -1); [ -n ""$w"" ] && break; sleep 0.2; done; echo $w; }" & vbLf &

@@ -8,10 +8,10 @@ Public Class SesionTests
     ' xdotool steps: espera waits for a visible window whose title matches (ventana gives it); otra
     ' for one other than Login ($L), whose message boxes share its title; clave clicks into Login's
     ' password box (focus stays lost after a message box closes, there being no window manager).
-    Private Const Pasos As String = "ve() { for i in $(seq 600); do xdotool search --onlyvisible --name ""$1"" 2>/dev/null | grep -qvx ""$2"" && { sleep 1; return 0; }; sleep 0.2; done; return 1; }" & vbLf &
+    Private Const Pasos As String = "ve() { local i; for i in $(seq 600); do xdotool search --onlyvisible --name ""$1"" 2>/dev/null | grep -qvx ""$2"" && { sleep 1; return 0; }; sleep 0.2; done; return 1; }" & vbLf &
         "espera() { ve ""$1"" x; }" & vbLf & "otra() { ve ""$1"" ""$L""; }" & vbLf &
         "clave() { xdotool mousemove --window $L 235 75 click 1; sleep 0.5; }" & vbLf &
-        "ventana() { for i in $(seq 50); do w=$(xdotool search --onlyvisible --name ""$1"" 2>/dev/null | head -1); [ -n ""$w"" ] && break; sleep 0.2; done; echo $w; }" & vbLf &
+        "ventana() { local i; for i in $(seq 50); do w=$(xdotool search --onlyvisible --name ""$1"" 2>/dev/null | head -1); [ -n ""$w"" ] && break; sleep 0.2; done; echo $w; }" & vbLf &
         "entra() { espera '^MINDS$'; L=$(ventana '^MINDS$'); xdotool type ""$1""; xdotool key Tab; xdotool type ""$2""; xdotool key Return; }" & vbLf
 
     ' The processes get a display of their own, where no window left by the in-process tests takes
@@ -115,7 +115,7 @@ Public Class SesionTests
         Assert.Equal(0, CInt(Bd.Valor("SELECT COUNT(*) FROM AUDITORIA WHERE IdUsuario = @p0 AND CTxtAud = 'Entrada a Minds Cliente'", Fila(u)("IdUsuario"))))
         Using p = Arranca(Carpeta, u, "PC01")
             Bash($"entra {u} mala; for i in 1 2 3; do espera 'Mensaje del sistema' && xdotool key Return; sleep 1; [ $i = 3 ] || {{ clave; xdotool key Return; }}; done
-                sleep 2; xdotool key Return")
+                espera '^CLIENTE$' && xdotool key Return")
             Assert.True(p.WaitForExit(30000))
         End Using
         Assert.True(CBool(Fila(u)("Bloqueado")))

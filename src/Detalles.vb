@@ -214,7 +214,7 @@ Public Class Detalles
                 parm = "Reportado por:" & txtReportadoPor.Text & ", " & "Nombre:" & txtNombre.Text & ", " & "No. Referencia:" & txtNo_Referencia.Text & ", " & "Estatus:" & cmbEstatus.Text & ", IdProducto:" & clsVaribles.Id_Producto & ", Patron:" & clsVaribles.Id_Patron
                 clsAud.RT_Auditoria(clsVaribles.varUsuario, 112, 1, "Cambio de estatus de alarma: " & parm)
 
-            ElseIf String.Equals(cmbEstatus.Text, "Cerrado", StringComparison.OrdinalIgnoreCase) Then
+            Else
                 Dim strQuery As String = ""
 
                 strQuery = "UPDATE TransaccionReporte SET Nota = '" & txtDescripcion.Text.Replace("'", "''") & "', Razon = '" & txtRazon.Text.Replace("'", "''") & "', IDESTATUSALARMA = " & cmbEstatus.SelectedValue & ", b24H = " & Convert.ToByte(bol24h) & " WHERE IdTransaccion = " & clsVaribles.Id_Transaccion & " AND IdProducto = " & clsVaribles.Id_Producto & " AND IdPatron = " & clsVaribles.Id_Patron

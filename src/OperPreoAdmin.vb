@@ -159,8 +159,6 @@ Public Class OperPreoAdmin
                 ctmp = ctmp & "nota = '" & Me.txtDescripcion.Text.Replace("'", "''") & "' where idTipoAlarma = " & idTipoAlarma & " and idtransaccion = " & Me.Label24.Text & " and IDPRODUCTO = " & Me.cboProducto.SelectedValue
 
                 c1.sbModifica2(ctmp)
-
-                myUtils.RT_Auditoria(clsVaribles.varUsuario, 114, 1, "Actualización: Transaccion = " & Me.Label24.Text & " Producto = " & Estatus & " Estatus = " & Me.ComboBox1.Text & " razon = " & Me.txtDescripcion.Text.Trim & "  Nota = " & Me.txtRazon.Text)
             Else
 
                 ctmp = "INSERT INTO TRANSACCIONREPORTE ("
@@ -174,9 +172,8 @@ Public Class OperPreoAdmin
 
                 c1.sbInserta(ctmp)
 
-                myUtils.RT_Auditoria(clsVaribles.varUsuario, 114, 1, "Actualización: Transaccion = " & Me.Label24.Text & " Producto = " & Estatus & " Estatus = " & Me.ComboBox1.Text & " razon = " & Me.txtDescripcion.Text.Trim & "  Nota = " & Me.txtRazon.Text)
-
             End If
+            myUtils.RT_Auditoria(clsVaribles.varUsuario, 114, 1, "Actualización: Transaccion = " & Me.Label24.Text & " Producto = " & Estatus & " Estatus = " & Me.ComboBox1.Text & " razon = " & Me.txtDescripcion.Text.Trim & "  Nota = " & Me.txtRazon.Text)
 
 
             c1 = New clsComplejo

@@ -333,9 +333,12 @@ Namespace C1.Win.C1TrueDBGrid
             ElseIf TypeOf dataSource Is DataTable Then
                 table = dataSource
             End If
-            View = If(table Is Nothing, Nothing, New System.Data.DataView(table))
-            ' A member of a DataSet shows the form's own view of it, so its sort reaches the form's bindings.
-            If TypeOf dataSource Is DataSet AndAlso Not String.IsNullOrEmpty(dataMember) AndAlso BindingContext IsNot Nothing Then View = CType(BindingContext(dataSource, dataMember), CurrencyManager).List
+            If TypeOf dataSource Is DataSet AndAlso Not String.IsNullOrEmpty(dataMember) AndAlso BindingContext IsNot Nothing Then
+                ' A member of a DataSet shows the form's own view of it, so its sort reaches the form's bindings.
+                View = CType(BindingContext(dataSource, dataMember), CurrencyManager).List
+            Else
+                View = If(table Is Nothing, Nothing, New System.Data.DataView(table))
+            End If
             If table IsNot Nothing Then
                 For Each dc As DataColumn In table.Columns
                     Dim gc As New DataGridViewTextBoxColumn With {.Name = dc.ColumnName, .HeaderText = dc.ColumnName, .DataPropertyName = dc.ColumnName}

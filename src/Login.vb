@@ -115,11 +115,15 @@ Public Class Login
     ' Usuario starts True, so the first attempt reads the connection and opens it. After a failure
     ' it is False, so later attempts reuse the connection already opened.
     If Usuario = True Then
-      o1.LEE(clsVaribles.Conexion.ConnectionString)
+      Try
+        o1.LEE(clsVaribles.Conexion.ConnectionString)
 
-      dmModulo.SqlConnection.ConnectionString = dmModulo.strConnection
-      dmModulo.SqlConnection.Open()
-      dmModulo.Conexion = True
+        dmModulo.SqlConnection.ConnectionString = dmModulo.strConnection
+        dmModulo.SqlConnection.Open()
+        dmModulo.Conexion = True
+      Catch ex As Exception
+        MessageBox.Show("No se ha podido conectar a la base de datos. Verifique con el administrador del sistema." & vbCr & "Detalles : " & vbCr & ex.Message, "Mensaje de sistema", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+      End Try
 
     End If
 

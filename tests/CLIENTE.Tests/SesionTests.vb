@@ -141,6 +141,25 @@ Public Class SesionTests
         Threading.Thread.Sleep(20)
         Dim bloqueado = NuevoUsuario(1, "clave1", 0)
         Bd.Ejecuta("UPDATE Usuario SET Bloqueado = 1 WHERE Usuario = @p0", bloqueado)
+        ' A server that does not answer is reported, and the next attempt reads the settings again.
+        Dim servidor = GetSetting("MIndsAgro", "Conexion", "Servidor")
+        dmModulo.SqlConnection.Close()
+        dmModulo.Conexion = False
+        Using s As New Login, d As New Dialogos()
+            s.Show()
+            s.txtUsuario.Text = activo
+            s.txtClave.Text = "clave2"
+            SaveSetting("MIndsAgro", "Conexion", "Servidor", "127.0.0.1,1")
+            Try
+                s.btnAceptar.PerformClick()
+            Finally
+                SaveSetting("MIndsAgro", "Conexion", "Servidor", servidor)
+                dmModulo.LEE()
+            End Try
+            s.btnAceptar.PerformClick()
+            Assert.StartsWith("No se ha podido conectar a la base de datos.", d.Textos(0))
+            Assert.Equal("No existe su cuenta de usuario en el sistema o no es un usuario activo.", d.Textos(1))
+        End Using
         For Each intento In {({activo, "clave2"}), ({inactivo, "clave1"}), ({bloqueado, "clave1"})}
             dmModulo.SqlConnection.Close()
             Dim f As New Login

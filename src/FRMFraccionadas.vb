@@ -154,7 +154,7 @@ Public Class FRMFraccionadas
 
 
             ' The row count of the main query is shown as the fractioned total. With no rows, both
-            ' totals become 0 and the detail grid's fields are cleared.
+            ' totals become 0 and the detail grid's fields are cleared and its data unbound.
             If clCompleto.ds.Tables(0).Rows.Count > 0 Then
                 txtTotFrac.Text = clCompleto.ds.Tables(0).Rows.Count
                 dgvFraccionada.DataSource = clCompleto.ds.Tables(0)
@@ -173,13 +173,12 @@ Public Class FRMFraccionadas
                 txtTotFraccionada.Text = 0
                 dgvFraccionada.Columns.Clear()
                 Flgdetalle.ClearFields()
+                Flgdetalle.DataSource = Nothing
 
             End If
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            ' The message is shown here and the exception is then raised again to the caller.
-            Throw ex
         End Try
 
     End Sub
@@ -480,7 +479,6 @@ Public Class FRMFraccionadas
             det.chk24H.Visible = False
             det.ShowDialog()
             det.Dispose()
-            ' sbBuscar rethrows its errors, and this handler's catch reports them.
             sbBuscar()
 
         Catch ex As Exception

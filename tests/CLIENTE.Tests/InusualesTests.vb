@@ -63,6 +63,14 @@ Public Class InusualesTests
             Dim desde = Date.Now
             f.BtnImprimir.PerformClick()
             Assert.Contains(Pantalla.Hoja(desde), Function(r) r.Contains("SEGUNDA"))
+            ' A failed search (an account longer than any) is shown; one with no rows leaves nothing to export.
+            f.txtCuenta.Text = New String("9"c, 31)
+            f.btnConsulta.PerformClick()
+            Assert.Contains("too long", d.Textos.Last)
+            f.txtCuenta.Text = "NO" & ref
+            f.btnConsulta.PerformClick()
+            f.BtnImprimir.PerformClick()
+            Assert.StartsWith("Presione primero", d.Textos.Last)
             f.BtnLimpiar1.PerformClick()
             Assert.Equal(0, f.dgvFraccionada.Columns.Count)
             Assert.Null(f.Flgdetalle.DataSource)

@@ -306,11 +306,11 @@ Public Class ClassSITI
             If objParamRep.ds.Tables(0).Rows.Count <> 0 Then
                 objParam = objParamRep.ds.Tables(0).Rows(0)
 
-                strNombreArchivo = "1" & objParamRep.ds.Tables(0).Rows(0).Item("id_institucionfin").ToString.PadLeft(6, "0") & Format(Date.Today, "YYMMDD") & ".002"
-                strCopiarEn = objParamRep.ds.Tables(0).Rows(0).Item("rutainusuales") & strNombreArchivo
+                strNombreArchivo = "1" & objParamRep.ds.Tables(0).Rows(0).Item("id_institucionfin").ToString.PadLeft(6, "0") & Format(Date.Today, "yyMMdd") & ".002"
+                strCopiarEn = objParamRep.ds.Tables(0).Rows(0).Item("rutainusuales") & "\" & strNombreArchivo
                 'Guarda los datos en el SubDirectorio Seleccionado por el Usuario 
                 If Not System.IO.Directory.Exists(objParamRep.ds.Tables(0).Rows(0).Item("rutainusuales")) Then
-                    System.IO.Directory.CreateDirectory("d:\carpeta")
+                    System.IO.Directory.CreateDirectory(objParamRep.ds.Tables(0).Rows(0).Item("rutainusuales"))
                 End If
                 If System.IO.File.Exists(strCopiarEn) Then
                     System.IO.File.Delete(strCopiarEn)
@@ -318,6 +318,7 @@ Public Class ClassSITI
                 objEscritura = File.Create(strCopiarEn)
             End If
 
+            objSW = New StreamWriter(objEscritura, System.Text.Encoding.Default)
             strSql = "SELECT producto,idproducto FROM cat_PRODUCTO WHERE activo = 1"
             objSuc = New clsComplejo
             objSuc.fdtDataSet(strSql)
@@ -334,7 +335,7 @@ Public Class ClassSITI
                     strSql = strSql & "cli.tipopersona, cli.telefono, cli.colonia, cli.clientenom, cli.apaterno, cli.amaterno, cli.rfc, cli.curp, "
                     strSql = strSql & "    cli.domicilio,ISNULL(trans.nota,'Sin Notas') nota, isnull(cli.id_actividad,'0000000') id_actividad,"
                     strSql = strSql & "    ISNULL(trans.razon,'Sin Razon') razon"
-                    strSql = strSql & "   FROM " & rsSuc("nombreproducto") & " Prod, TransaccionReporte Trans, sucursal suc,cliente cli,cuenta ct, cat_pais"
+                    strSql = strSql & "   FROM " & rsSuc("producto") & " Prod, TransaccionReporte Trans, sucursal suc,cliente cli,cuenta ct, cat_pais"
                     strSql = strSql & "    WHERE trans.idproducto =  " & rsSuc("idproducto")
                     strSql = strSql & "     AND trans.id_alarma = 4 "
                     strSql = strSql & "      AND prod.idtransaccion = trans.idtransaccion "
@@ -342,7 +343,7 @@ Public Class ClassSITI
                     strSql = strSql & "       AND prod.no_cuenta = ct.no_cuenta "
                     strSql = strSql & "      AND ct.idcliente = cli.idcliente "
                     strSql = strSql & " AND cli.idpaisnacionalidad = cat_pais.idpais "
-                    strSql = strSql & "       AND prod.fecha BETWEEN convert(datetime,'20090601',112) AND convert(datetime,'20090701' ,112) "
+                    strSql = strSql & "       AND prod.fecha BETWEEN convert(datetime,'" & objParamRep.ObtenFecha(fInicio, "YYYYMMDD") & "',112) AND convert(datetime,'" & objParamRep.ObtenFecha(fFinal, "YYYYMMDD") & "' ,112) "
                     strSql = strSql & " GROUP BY [prod].Fecha,[ct].idcliente,[prod].No_Cuenta,suc.id_plaza,prod.id_sucursal,prod.id_tipooperacion,"
                     strSql = strSql & " prod.id_insmonetario,prod.idmoneda,cli.nacionalidad,cli.tipopersona,cli.telefono,cli.colonia,cli.clientenom,"
                     strSql = strSql & " cli.apaterno, cli.amaterno, cli.rfc,cli.curp, cli.domicilio,trans.nota,cli.id_actividad,trans.razon"
@@ -352,7 +353,6 @@ Public Class ClassSITI
 
                     objdata.fdtDataSet(strSql)
 
-                    objSW = New StreamWriter(objEscritura, System.Text.Encoding.Default)
                     If objdata.ds.Tables(0).Rows.Count <> 0 Then
                         For j = 0 To objdata.ds.Tables(0).Rows.Count - 1
                             rs24Datos = objdata.ds.Tables(0).Rows(j)
@@ -410,11 +410,11 @@ Public Class ClassSITI
 
                             objSW.WriteLine(strRenglon.ToString.ToUpper)
                         Next
-                        objSW.Close()
 
                     End If
                 Next
             End If
+            objSW.Close()
 
         Catch ex As Exception
             MessageBox.Show("Error en la Generacion Reporte Relevantes " & ex.Message, "MINDS", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -1247,6 +1247,7 @@ Public Class ClassSITI
                 Dim msg As String = "GENERACION DE REPORTE RIP RELEVANTES (FECHA INICIAL: " & fInicio.ToString("dd/MM/yyyy") & ", FECHA FINAL:" & fFinal.ToString("dd/MM/yyyy") & ")"
                 Dim objLog As ClassMyUtils = New ClassMyUtils
                 objLog.RT_Auditoria(clsVaribles.varUsuario, 116, 1, msg)
+                MsgBox("El Archivo " & strCopiarEn & " se Creo Satisfactoriamente ", MsgBoxStyle.Information, Application.ProductName)
 
             Catch ex As Exception
                 MsgBox("Error al Guardar la informacion en el archivo. " & ex.ToString, MsgBoxStyle.Critical, Application.ProductName)
@@ -1255,7 +1256,6 @@ Public Class ClassSITI
 
             End Try
         Finally
-            MsgBox("El Archivo " & strCopiarEn & " se Creo Satisfactoriamente ", MsgBoxStyle.Information, Application.ProductName)
             If System.IO.File.Exists(strCopiarEn) Then
                 objSW.Close()
             End If
@@ -1291,11 +1291,11 @@ Public Class ClassSITI
                 If objParamRep.ds.Tables(0).Rows.Count <> 0 Then
                     objParam = objParamRep.ds.Tables(0).Rows(0)
 
-                    strNombreArchivo = "1" & objParamRep.ds.Tables(0).Rows(0).Item("id_institucionfin").ToString.PadLeft(6, "0") & Format(Date.Today, "YYMMDD") & ".002"
-                    strCopiarEn = objParamRep.ds.Tables(0).Rows(0).Item("rutainusuales") & strNombreArchivo
+                    strNombreArchivo = "1" & objParamRep.ds.Tables(0).Rows(0).Item("id_institucionfin").ToString.PadLeft(6, "0") & Format(Date.Today, "yyMMdd") & ".002"
+                    strCopiarEn = objParamRep.ds.Tables(0).Rows(0).Item("rutainusuales") & "\" & strNombreArchivo
 
                     If Not System.IO.Directory.Exists(objParamRep.ds.Tables(0).Rows(0).Item("rutainusuales")) Then
-                        System.IO.Directory.CreateDirectory("d:\carpeta")
+                        System.IO.Directory.CreateDirectory(objParamRep.ds.Tables(0).Rows(0).Item("rutainusuales"))
                     End If
                     If System.IO.File.Exists(strCopiarEn) Then
                         System.IO.File.Delete(strCopiarEn)
@@ -1303,6 +1303,7 @@ Public Class ClassSITI
                     objEscritura = File.Create(strCopiarEn)
                 End If
 
+                objSW = New StreamWriter(objEscritura, System.Text.Encoding.Default)
                 strSql = "SELECT producto,idproducto FROM cat_PRODUCTO WHERE activo = 1"
                 objSuc = New clsComplejo
                 objSuc.fdtDataSet(strSql)
@@ -1315,14 +1316,14 @@ Public Class ClassSITI
                         strSql = strSql & "     cli.nacionalidad,cli.tipopersona,cli.telefono,cli.colonia,cli.clientenom, cli.apaterno, cli.amaterno, cli.rfc,cli.curp, "
                         strSql = strSql & "    cli.domicilio,ISNULL(trans.nota,'Sin Notas') nota, isnull(cli.id_actividad,'0000000') id_actividad,"
                         strSql = strSql & "    ISNULL(trans.razon,'Sin Razon') razon"
-                        strSql = strSql & "   FROM " & rsSuc("nombreproducto") & " Prod, TransaccionReporte Trans, sucursal suc,cliente cli,cuenta ct"
+                        strSql = strSql & "   FROM " & rsSuc("producto") & " Prod, TransaccionReporte Trans, sucursal suc,cliente cli,cuenta ct"
                         strSql = strSql & "    WHERE trans.idproducto =  " & rsSuc("idproducto")
                         strSql = strSql & "     AND trans.id_alarma = 4 "
                         strSql = strSql & "      AND prod.idtransaccion = trans.idtransaccion "
                         strSql = strSql & "       AND prod.id_sucursal = suc.id_sucursal "
                         strSql = strSql & "       AND prod.no_cuenta = ct.no_cuenta "
                         strSql = strSql & "      AND ct.idcliente = cli.idcliente "
-                        strSql = strSql & "       AND prod.fecha BETWEEN convert(datetime,'20090601',103) AND convert(datetime,'20090701' ,103) "
+                        strSql = strSql & "       AND prod.fecha BETWEEN convert(datetime,'" & objParamRep.ObtenFecha(fInicio, "YYYYMMDD") & "',103) AND convert(datetime,'" & objParamRep.ObtenFecha(fFinal, "YYYYMMDD") & "' ,103) "
                         strSql = strSql & " GROUP BY [prod].Fecha,[ct].idcliente,[prod].No_Cuenta,suc.id_plaza,prod.id_sucursal,prod.id_tipooperacion,"
                         strSql = strSql & " prod.id_insmonetario,prod.idmoneda,cli.nacionalidad,cli.tipopersona,cli.telefono,cli.colonia,cli.clientenom,"
                         strSql = strSql & " cli.apaterno, cli.amaterno, cli.rfc,cli.curp, cli.domicilio,trans.nota,cli.id_actividad,trans.razon"
@@ -1332,7 +1333,6 @@ Public Class ClassSITI
 
                         objdata.fdtDataSet(strSql)
 
-                        objSW = New StreamWriter(objEscritura, System.Text.Encoding.Default)
                         If objdata.ds.Tables(0).Rows.Count <> 0 Then
                             For j = 0 To objdata.ds.Tables(0).Rows.Count - 1
                                 rs24Datos = objdata.ds.Tables(0).Rows(j)
@@ -1381,11 +1381,12 @@ Public Class ClassSITI
 
                                 objSW.WriteLine(strRenglon.ToString.ToUpper)
                             Next
-                            objSW.Close()
 
                         End If
                     Next
                 End If
+                objSW.Close()
+                MsgBox("El Archivo " & strCopiarEn & " se Creo Satisfactoriamente ", MsgBoxStyle.Information, Application.ProductName)
 
             Catch ex2 As Exception
                 MsgBox("Error al Guardar la ingormacion en el archivo. " & ex2.ToString, MsgBoxStyle.Critical, Application.ProductName)
@@ -1394,7 +1395,6 @@ Public Class ClassSITI
 
             End Try
         Finally
-            MsgBox("El Archivo " & strCopiarEn & " se Creo Satisfactoriamente ", MsgBoxStyle.Information, Application.ProductName)
             If System.IO.File.Exists(strCopiarEn) Then
                 objSW.Close()
             End If
@@ -1564,12 +1564,12 @@ Public Class ClassSITI
                             ' Semicolons in the note and reason are not replaced before
                             ' LimpiarUrl. Here the reason field ends with a separator, unlike in
                             ' ReporteInusuales.
-                            If objI24Data("nota") <> "" Then
+                            If objI24Data("nota").ToString <> "" Then
                                 strCampoArchivo &= objI24Data("nota") & ";" '256
                             Else
                                 strCampoArchivo &= objRel.Reemplaza_DBNULL(objI24Data("nota"), "") & ";" '256
                             End If
-                            If objI24Data("razon") <> "" Then
+                            If objI24Data("razon").ToString <> "" Then
 
                                 strCampoArchivo &= UCase(objI24Data("razon")) & ";"
                             Else
@@ -1621,7 +1621,7 @@ Public Class ClassSITI
             Dim Util As New ClassMyUtils
             Util.RT_Auditoria(clsVaribles.varUsuario, 116, 1, "Error al generar el archivo: " & ex.Message)
 
-            objSW.Close()
+            If objSW IsNot Nothing Then objSW.Close()
         End Try
 
     End Sub
@@ -1670,14 +1670,14 @@ Public Class ClassSITI
                 objFS = New FileStream(strCopiarEn, IO.FileMode.OpenOrCreate, FileAccess.Write)
                 objSW = New StreamWriter(objFS)
 
-                intID24 = 1
+                intID24 = 0
                 strSQL = "SELECT case producto when 'Daños' then 'Danos' else  producto end as producto,idproducto FROM cat_PRODUCTO WHERE activo = 1 "
 
                 objP24 = New clsComplejo
                 objP24.fdtDataSet(strSQL)
 
                 If objP24.ds.Tables(0).Rows.Count <> 0 Then
-                    For i = 0 To objP24.ds.tables(0).rows.count - 1
+                    Dim i As Integer = 0
                         rsProducto = objP24.ds.tables(0).rows(i)
                         strSQL = ""
                         strSQL = ""
@@ -1691,10 +1691,7 @@ Public Class ClassSITI
                                 objI24Data = objI24.ds.Tables(0).Rows(xP)
 
 
-                                ' Same operation/related rule as ReportePre. Here intID24 starts
-                                ' at 1 and is not reset before the rows, and both it and
-                                ' contadorPrefectura carry over between passes of the product
-                                ' loop.
+                                ' Same operation/related rule as ReportePre.
                                 If objI24Data.Item("B_ESPERSONAREL").ToString = "True" Then
                                     esPrefectura = False
                                     If intID24 = 0 Then
@@ -1853,7 +1850,6 @@ Public Class ClassSITI
 
                         End If
 
-                    Next
 
                 End If
 
@@ -1872,7 +1868,7 @@ Public Class ClassSITI
             MessageBox.Show("Error Generacion Reporte Preocupantes " & ex.Message, "MINDS", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Dim Util As New ClassMyUtils
             Util.RT_Auditoria(clsVaribles.varUsuario, 116, 1, "Error al generar el archivo: " & ex.Message)
-            objSW.Close()
+            If objSW IsNot Nothing Then objSW.Close()
         End Try
     End Sub
     ''' <summary>
@@ -2033,12 +2029,12 @@ Public Class ClassSITI
                             'Información Complementaria                                
 
 
-                            If objI24Data("nota") <> "" Then
+                            If objI24Data("nota").ToString <> "" Then
                                 strCampoArchivo &= objI24Data("nota") & ";" '256
                             Else
                                 strCampoArchivo &= objRel.Reemplaza_DBNULL(objI24Data("nota"), "") & ";" '256
                             End If
-                            If objI24Data("razon") <> "" Then
+                            If objI24Data("razon").ToString <> "" Then
 
                                 strCampoArchivo &= UCase(objI24Data("razon")) & ";"
                             Else
@@ -2084,7 +2080,7 @@ Public Class ClassSITI
             Dim Util As New ClassMyUtils
             Util.RT_Auditoria(clsVaribles.varUsuario, 116, 1, "Error al generar el archivo: " & ex.Message)
 
-            objSW.Close()
+            If objSW IsNot Nothing Then objSW.Close()
 
         End Try
     End Sub

@@ -112,6 +112,21 @@ Public Class SITITests
         End Using
         Assert.Equal(5, CInt(Bd.Valor("SELECT IdEstatusTransaccion FROM OperacionesSinTran WHERE idSinTransaccion = @p0", id)))
         Assert.Equal(auditadas + 1, Auditorias())
+
+        ' ArchivoPre (a numeric institution id, RutaInusuales\Reportes) numbers the operations from 000001.
+        SinTransaccionTests.Operacion(c, "PRA" & Marca, 3, 2, "PREOCUPANTE", Dia)
+        Dim institucion = Ruta("IdInstitucionFinanciera")
+        Bd.Ejecuta("UPDATE ParamRep SET IdInstitucionFinanciera = '40001'")
+        Try
+            IO.Directory.CreateDirectory(Ruta("RutaInusuales") & "/Reportes")
+            Using d As New Dialogos
+                Call New ClassSITI().ArchivoPre(Dia, Dia)
+            End Using
+            Dim lineas = IO.File.ReadAllLines(Ruta("RutaInusuales") & "/Reportes/3040001" & Dia.ToString("yyyyMMdd") & ".002")
+            Assert.Equal("000001", Assert.Single(lineas, Function(x) x.Contains("PRA" & Marca)).Split(";"c)(2))
+        Finally
+            Bd.Ejecuta("UPDATE ParamRep SET IdInstitucionFinanciera = @p0", institucion)
+        End Try
     End Sub
 
     ' Parámetros shows and saves ParamRep; the next file goes to the new folder, created when
@@ -156,6 +171,9 @@ Public Class SITITests
                 Assert.StartsWith("Error en la generación del reporte inusuales ", d.Textos.Last)
                 Assert.Equal(auditadas + 1, Auditorias())
                 Assert.StartsWith("Inusuales: error al generar reporte ", Bd.Valor("SELECT CTxtAud FROM AUDITORIA WHERE IdSuceso = 116 ORDER BY IdAuditoria DESC LIMIT 1"))
+                ' The unusual-operations file of the older layout reports the same error with no file open.
+                Call New ClassSITI().ArchivoInusuales(#1/1/1999#, #1/1/1999#)
+                Assert.StartsWith("Error en la Generación del Reporte de Inusuales: ", d.Textos.Last)
             End Using
         Finally
             Bd.Ejecuta("UPDATE ParamRep SET IdInstitucionFinanciera = @p0, RutaInusuales = @p1", antes("IdInstitucionFinanciera"), antes("RutaInusuales"))
